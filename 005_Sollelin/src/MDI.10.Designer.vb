@@ -1,0 +1,62 @@
+Partial Class MDI
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ToolStripButton_radio_cancela_busca As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton_radio_busca_conta As System.Windows.Forms.ToolStripButton
+    Friend WithEvents DataGridViewImageColumn5 As System.Windows.Forms.DataGridViewImageColumn
+    Friend WithEvents DataGridViewTextBoxColumn19 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn20 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn21 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents carteira As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn22 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn23 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn24 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents frequencia As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewImageColumn6 As System.Windows.Forms.DataGridViewImageColumn
+    Friend WithEvents falha_radio As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents sinal As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ToolStripStatusLabel_servidor As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel_ausencia_operador As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripButton_aplicar_filtro As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator_monitorar As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem_monitorar As System.Windows.Forms.ToolStripMenuItem
+
+    Friend WithEvents TabControl_desarmados As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage_desarmados_alarmes As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage_desarmados_imagens As System.Windows.Forms.TabPage
+    Public WithEvents Grid_imagens_desarmados As System.Windows.Forms.DataGridView
+    Friend WithEvents DataGridViewImageColumn7 As DataGridViewImageColumn
+    Friend WithEvents DataGridViewTextBoxColumn25 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn26 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn27 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn28 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn29 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn30 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn31 As DataGridViewTextBoxColumn
+    Friend WithEvents p2p_monitoramento As DataGridViewTextBoxColumn
+    Friend WithEvents p2p_status As DataGridViewTextBoxColumn
+    Friend WithEvents Column_monitoramento As DataGridViewTextBoxColumn
+    Friend WithEvents Column_status As DataGridViewTextBoxColumn
+    Friend WithEvents TabControl_status As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage_status_falha As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage_status_sem_com As System.Windows.Forms.TabPage
+    Public WithEvents GridComunicacao As System.Windows.Forms.DataGridView
+    Friend WithEvents lbl_comunicacao_id As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn10 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn13 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn16 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn17 As DataGridViewTextBoxColumn
+    Friend WithEvents lbl_status_conectados As ToolStripLabel
+    Friend WithEvents lbl_status_desconectados As ToolStripLabel
+    Friend WithEvents lbl_status_aguardando As ToolStripLabel
+    Friend WithEvents ToolStripSeparator12 As ToolStripSeparator
+    Public WithEvents GridView_imagens_dispositivos As DataGridView
+    Friend WithEvents ToolStrip_imagens As ToolStrip
+    Friend WithEvents bt_imagens_filtrar As ToolStripButton
+    Friend WithEvents ToolStripSeparator13 As ToolStripSeparator
+    Friend WithEvents drop_imagens_status_conexao_filtro As ToolStripDropDownButton
+    Friend WithEvents mnu_imagens_conexao_pendente As ToolStripMenuItem
+    Friend WithEvents mnu_imagens_conexao_desconectado As ToolStripMenuItem
+    Friend WithEvents mnu_imagens_conexao_conectado As ToolStripMenuItem
+    Friend WithEvents drop_imagens_fabricante_dispositivo As ToolStripComboBox
+End Class
