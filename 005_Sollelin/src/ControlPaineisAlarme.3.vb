@@ -1,7 +1,5 @@
 Imports Newtonsoft.Json
 Imports Sollelin.ControlPaineisAlarme.enviaCmdTCP
-Imports sollelin.ControlPaineisAlarme.Log_atividades_alertas
-Imports Sollelin.ControlPaineisAlarme.log_sistema
 Imports Sollelin.ControlPaineisAlarme.timer_listview
 Imports sollelin.tortaren
 
@@ -40,20 +38,20 @@ Partial Public Class ControlPaineisAlarme
                                                      ' match wins. A camera that matches none of them
                                                      ' opens nothing and raises no event.
                                                      If camera.rtsp = True And camera.p2p = False And camera.Ezcloud = False Then
-                                                         RaiseEvent Inicia_popup_RMTP(camera)
+                                                         RaiseEvent _Inicia_popup_RMTP(camera)
                                                      ElseIf camera.tcp = True And camera.p2p = False And camera.Ezcloud = False Then
-                                                         RaiseEvent Inicia_popup_TCP(camera)
+                                                         RaiseEvent _Inicia_popup_TCP(camera)
 
                                                      ElseIf camera.p2p = True And camera.sdk = False And camera.Ezcloud = False Then
 
                                                          ' For camera id 7 this gives
                                                          ' "?id=7&template=simple".
                                                          Dim parametro As String = "?id=" & camera.id & "&template=simple"
-                                                         RaiseEvent Inicia_popup_web(camera.descricao, parametro, "live")
+                                                         RaiseEvent _Inicia_popup_web(camera.descricao, parametro, "live")
                                                      ElseIf camera.p2p = True And camera.sdk = True And camera.Ezcloud = False Then
-                                                         RaiseEvent Inicia_popup_sdk(camera.descricao, camera.id_dvr, camera.channel)
+                                                         RaiseEvent _Inicia_popup_sdk(camera.descricao, camera.id_dvr, camera.channel)
                                                      ElseIf camera.p2p = True And camera.sdk = True And camera.Ezcloud = True Then
-                                                         RaiseEvent Inicia_popup_Ezcloud(camera.descricao, camera.id_dvr, camera.channel, camera.qualidade)
+                                                         RaiseEvent _Inicia_popup_Ezcloud(camera.descricao, camera.id_dvr, camera.channel, camera.qualidade)
                                                      End If
                                                  Else
                                                      Try
@@ -66,14 +64,14 @@ Partial Public Class ControlPaineisAlarme
                                                          If camera.p2p = True And camera.sdk = False And camera.Ezcloud = False Then
                                                              Dim parametro As String = "?id=" & camera.id & "&template=simple"
 
-                                                             RaiseEvent Play_Camera(parametro_central, camera)
+                                                             RaiseEvent _Play_Camera(parametro_central, camera)
                                                          ElseIf camera.p2p = True And camera.sdk = True And camera.Ezcloud = False Then
-                                                             RaiseEvent Play_Camera(parametro_central, camera)
+                                                             RaiseEvent _Play_Camera(parametro_central, camera)
                                                          ElseIf camera.p2p = True And camera.sdk = True And camera.Ezcloud = True Then
-                                                             RaiseEvent Play_Camera(parametro_central, camera)
+                                                             RaiseEvent _Play_Camera(parametro_central, camera)
                                                          Else
 
-                                                             RaiseEvent Play_Camera(parametro_central, camera)
+                                                             RaiseEvent _Play_Camera(parametro_central, camera)
 
 
                                                          End If
@@ -86,7 +84,7 @@ Partial Public Class ControlPaineisAlarme
                                              End Sub))
 
                     Else
-                        RaiseEvent Log_atividades_alertas("Imagens", "Câmera vinculada é invalida, o endereço foi alterado ou removido!", _Icones.cftv, False)
+                        RaiseEvent _Log_atividades_alertas("Imagens", "Câmera vinculada é invalida, o endereço foi alterado ou removido!", _Icones.cftv, False)
 
                     End If
                 End If
@@ -104,63 +102,63 @@ Partial Public Class ControlPaineisAlarme
     Private Sub mnu_painel_donwload_Click(sender As Object, e As EventArgs)
         Dim menu As ToolStripMenuItem = sender
         Dim painel As Modelos._Cliente_novo.Paineis_Alarme = menu.Tag
-        RaiseEvent donwload_painel(painel)
+        RaiseEvent _donwload_painel(painel)
 
     End Sub
 
     Private Sub mnu_painel_relogio_Click(sender As Object, e As EventArgs)
         Dim menu As ToolStripMenuItem = sender
         Dim painel As Modelos._Cliente_novo.Paineis_Alarme = menu.Tag
-        RaiseEvent relogio_painel(painel)
+        RaiseEvent _relogio_painel(painel)
 
     End Sub
 
     Private Sub mnu_painel_reboot_Click(sender As Object, e As EventArgs)
         Dim menu As ToolStripMenuItem = sender
         Dim painel As Modelos._Cliente_novo.Paineis_Alarme = menu.Tag
-        RaiseEvent reboot_painel(painel)
+        RaiseEvent _reboot_painel(painel)
     End Sub
 
     Private Sub mnu_painel_monitorar_atualizar_Click(sender As Object, e As EventArgs)
         Dim menu As ToolStripMenuItem = sender
         Dim painel As Modelos._Cliente_novo.Paineis_Alarme = menu.Tag
-        RaiseEvent monitorar_painel_atualizar(painel)
+        RaiseEvent _monitorar_painel_atualizar(painel)
     End Sub
 
     Private Sub mnu_painel_monitorar_automatico_Click(sender As Object, e As EventArgs)
         Dim menu As ToolStripMenuItem = sender
         Dim painel As Modelos._Cliente_novo.Paineis_Alarme = menu.Tag
-        RaiseEvent monitorar_painel_automatico(painel)
+        RaiseEvent _monitorar_painel_automatico(painel)
     End Sub
 
     Private Sub mnu_painel_reiniciar_conexao_Click(sender As Object, e As EventArgs)
         Dim menu As ToolStripMenuItem = sender
         Dim painel As Modelos._Cliente_novo.Paineis_Alarme = menu.Tag
-        RaiseEvent reinicia_conexão_painel(painel)
+        RaiseEvent _reinicia_conexão_painel(painel)
     End Sub
 
     Private Sub mnu_painel_mac_Click(sender As Object, e As EventArgs)
         Dim menu As ToolStripMenuItem = sender
         Dim painel As Modelos._Cliente_novo.Paineis_Alarme = menu.Tag
-        RaiseEvent consulta_mac_intelbras(painel)
+        RaiseEvent _consulta_mac_intelbras(painel)
     End Sub
 
     Private Sub mnu_painel_programador_monitorar_Click(sender As Object, e As EventArgs)
         Dim menu As ToolStripMenuItem = sender
         Dim painel As Modelos._Cliente_novo.Paineis_Alarme = menu.Tag
-        RaiseEvent Carrega_Programador_monitorar(painel)
+        RaiseEvent _Carrega_Programador_monitorar(painel)
     End Sub
 
     Private Sub mnu_painel_programador_Click(sender As Object, e As EventArgs)
         Dim menu As ToolStripMenuItem = sender
         Dim painel As Modelos._Cliente_novo.Paineis_Alarme = menu.Tag
-        RaiseEvent Carrega_Programador(painel)
+        RaiseEvent _Carrega_Programador(painel)
     End Sub
 
     Private Sub mnu_hablita_importar_dados_painel_Click(sender As Object, e As EventArgs)
         Dim menu As ToolStripMenuItem = sender
         Dim painel As Modelos._Cliente_novo.Paineis_Alarme = menu.Tag
-        RaiseEvent hablita_importar_dados_painel(painel)
+        RaiseEvent _hablita_importar_dados_painel(painel)
     End Sub
 
     ''' <summary>
@@ -200,13 +198,13 @@ Partial Public Class ControlPaineisAlarme
 
         ' Command layout is PGM,<output>,A,<master password>;<panel id>;REPOSTA. The icon is set
         ' to 84 (on) as soon as the command is sent, without waiting for the panel's reply.
-        RaiseEvent enviar_comando_tcp("PGM," & parametro._pgm.PGM & ",A," & parametro.senha_master & ";" & parametro.id_painel & ";REPOSTA")
+        RaiseEvent _enviar_comando_tcp("PGM," & parametro._pgm.PGM & ",A," & parametro.senha_master & ";" & parametro.id_painel & ";REPOSTA")
         Dim barraferramenta As ToolStrip = menu.GetCurrentParent
         ' Disables the first item of the strip that owns this menu item. The handler assumes the
         ' menu item is still attached to that strip.
         barraferramenta.Items.Item(0).Enabled = False
         treenode.ImageIndex = 84
-        RaiseEvent registra_log(parametro.id_cliente, "Enviou comando para ativar a PGM:" & parametro._pgm.PGM & "!")
+        RaiseEvent _registra_log(parametro.id_cliente, "Enviou comando para ativar a PGM:" & parametro._pgm.PGM & "!")
 
     End Sub
 
@@ -221,11 +219,11 @@ Partial Public Class ControlPaineisAlarme
 
         Dim parametro As _parametros_comando_pgm = treenode.Tag
 
-        RaiseEvent enviar_comando_tcp("PGM," & parametro._pgm.PGM & ",A," & parametro.senha_master & ";" & parametro.id_painel & ";REPOSTA")
+        RaiseEvent _enviar_comando_tcp("PGM," & parametro._pgm.PGM & ",A," & parametro.senha_master & ";" & parametro.id_painel & ";REPOSTA")
         Dim barraferramenta As ToolStrip = menu.GetCurrentParent
         barraferramenta.Items.Item(0).Enabled = False
         treenode.ImageIndex = 84
-        RaiseEvent registra_log(parametro.id_cliente, "Enviou comando para ativar a PGM:" & parametro._pgm.PGM & "!")
+        RaiseEvent _registra_log(parametro.id_cliente, "Enviou comando para ativar a PGM:" & parametro._pgm.PGM & "!")
     End Sub
 
     Private Sub mnu_pgm_desativar_Click(sender As Object, e As EventArgs)
@@ -234,11 +232,11 @@ Partial Public Class ControlPaineisAlarme
         Dim treenode As TreeNode = menu.Tag
         Dim parametro As _parametros_comando_pgm = treenode.Tag
 
-        RaiseEvent enviar_comando_tcp("PGM," & parametro._pgm.PGM & ",D," & parametro.senha_master & ";" & parametro.id_painel & ";REPOSTA")
+        RaiseEvent _enviar_comando_tcp("PGM," & parametro._pgm.PGM & ",D," & parametro.senha_master & ";" & parametro.id_painel & ";REPOSTA")
         Dim barraferramenta As ToolStrip = menu.GetCurrentParent
         barraferramenta.Items.Item(0).Enabled = False
         treenode.ImageIndex = 83
-        RaiseEvent registra_log(parametro.id_cliente, "Enviou comando para desativar a PGM:" & parametro._pgm.PGM & "!")
+        RaiseEvent _registra_log(parametro.id_cliente, "Enviou comando para desativar a PGM:" & parametro._pgm.PGM & "!")
 
     End Sub
 
@@ -353,7 +351,7 @@ Partial Public Class ControlPaineisAlarme
         ' throws ArgumentOutOfRangeException, so no ANLR command is sent.
         _zonas = _zonas.Substring(0, _zonas.Length - 1)
 
-        RaiseEvent enviar_comando_tcp("ANLR," & _zonas & ",A," & parametro.senha_master & ";" & parametro.id_painel & ";REPOSTA")
+        RaiseEvent _enviar_comando_tcp("ANLR," & _zonas & ",A," & parametro.senha_master & ";" & parametro.id_painel & ";REPOSTA")
 
     End Sub
 
@@ -365,26 +363,26 @@ Partial Public Class ControlPaineisAlarme
         Dim parametro As parametros_mnu_comando = menuright.Tag
         ' The modes sent are NRM (normal), FORCE, STAY and AWAY, each for the partition stored in
         ' the menu's Tag.
-        RaiseEvent enviar_comando_tcp("ARM," & parametro.id_particao & ",NRM," & parametro.senha_master & ";" & parametro.id_painel & ";REPOSTA")
+        RaiseEvent _enviar_comando_tcp("ARM," & parametro.id_particao & ",NRM," & parametro.senha_master & ";" & parametro.id_painel & ";REPOSTA")
 
     End Sub
 
     Private Sub mnu_area_armar_forcado_Click(sender As Object, e As EventArgs)
         Dim menuright As ToolStripMenuItem = sender
         Dim parametro As parametros_mnu_comando = menuright.Tag
-        RaiseEvent enviar_comando_tcp("ARM," & parametro.id_particao & ",FORCE," & parametro.senha_master & ";" & parametro.id_painel & ";REPOSTA")
+        RaiseEvent _enviar_comando_tcp("ARM," & parametro.id_particao & ",FORCE," & parametro.senha_master & ";" & parametro.id_painel & ";REPOSTA")
     End Sub
 
     Private Sub mnu_area_armar_ficar_Click(sender As Object, e As EventArgs)
         Dim menuright As ToolStripMenuItem = sender
         Dim parametro As parametros_mnu_comando = menuright.Tag
-        RaiseEvent enviar_comando_tcp("ARM," & parametro.id_particao & ",STAY," & parametro.senha_master & ";" & parametro.id_painel & ";REPOSTA")
+        RaiseEvent _enviar_comando_tcp("ARM," & parametro.id_particao & ",STAY," & parametro.senha_master & ";" & parametro.id_painel & ";REPOSTA")
     End Sub
 
     Private Sub mnu_area_armar_dormir_Click(sender As Object, e As EventArgs)
         Dim menuright As ToolStripMenuItem = sender
         Dim parametro As parametros_mnu_comando = menuright.Tag
-        RaiseEvent enviar_comando_tcp("ARM," & parametro.id_particao & ",AWAY, " & parametro.senha_master & ";" & parametro.id_painel & ";REPOSTA")
+        RaiseEvent _enviar_comando_tcp("ARM," & parametro.id_particao & ",AWAY, " & parametro.senha_master & ";" & parametro.id_painel & ";REPOSTA")
     End Sub
 
 
@@ -393,7 +391,7 @@ Partial Public Class ControlPaineisAlarme
         Dim menuright As ToolStripMenuItem = sender
         Dim parametro As parametros_mnu_comando = menuright.Tag
         ' Disarm uses the same partition, password and panel fields as the arm commands.
-        RaiseEvent enviar_comando_tcp("DSM," & parametro.id_particao & ",N," & parametro.senha_master & ";" & parametro.id_painel & ";REPOSTA")
+        RaiseEvent _enviar_comando_tcp("DSM," & parametro.id_particao & ",N," & parametro.senha_master & ";" & parametro.id_painel & ";REPOSTA")
     End Sub
 
 

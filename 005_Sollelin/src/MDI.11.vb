@@ -256,6 +256,5 @@ Partial Public Class MDI
     Private Delegate Sub mostra_alerta_painel_(titulo_ As String, mensagem_ As String, Icone As tortaren._Icones, sinc As Boolean)
     Private Delegate Sub mostra_log_(log As String)
     Private Delegate Sub mostra_popup_fundo_(viajando As Boolean, titulo_ As String, mensagem_ As String, _nome As String, _avisa As Boolean)
-    Private Delegate Sub tocar_som_(som As String)
 
 End Class

@@ -10,6 +10,7 @@ Public Class ClienteImagensDispositivos
     Public Class Device
         Property id As Integer
         Property ID_device As Integer
+        Property id_cliente As Integer
         Property conta As String
         Property nome_fantazia As String
         Property descricao As String

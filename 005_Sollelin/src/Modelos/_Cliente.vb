@@ -463,11 +463,11 @@ Public Class _Cliente
         Public Property p2p As Boolean
         Public Property url_camera As String
         ''' <summary>
-        ''' Holds an object of the ComandosImagens type and stays Nothing unless something assigns
+        ''' Holds a CameraItem and stays Nothing unless something assigns
         ''' it. It has no ignore attribute, so a name-based serializer reads and writes it under the
         ''' key _camera_associada.
         ''' </summary>
-        Public Property _camera_associada As ComandosImagens.CameraItem
+        Public Property _camera_associada As CameraItem
         Public Property tipo_sensor As String
         Public Property area As String
         Public Property area_descricao As String
