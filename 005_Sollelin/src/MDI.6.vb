@@ -125,10 +125,9 @@ Partial Public Class MDI
     End Sub
 
     ''' <summary>
-    ''' This has no Handles clause, so it runs only if attached to a grid with AddHandler. In this
-    ''' grid the customer id is in cell 0 and the account in cell 1.
+    ''' In this grid the customer id is in cell 0 and the account in cell 1.
     ''' </summary>
-    Private Sub GridComunicacao_CellClick(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub GridComunicacao_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles GridComunicacao.CellClick
 
         Dim idCliente As Integer
         Dim Conta As String
@@ -155,10 +154,9 @@ Partial Public Class MDI
 
 
     ''' <summary>
-    ''' This has no Handles clause either. The cell layout is the same as in the single-click
-    ''' handler.
+    ''' The cell layout is the same as in the single-click handler.
     ''' </summary>
-    Private Sub GridComunicacao_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub GridComunicacao_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles GridComunicacao.CellDoubleClick
 
         Dim idCliente As Integer
         Dim Conta As String
@@ -687,7 +685,6 @@ Partial Public Class MDI
 
 
     ''' <summary>
-    ''' Only double-click is handled for this grid, so a single click does not load the customer.
     ''' The cell layout matches the permanencias grid.
     ''' </summary>
     Private Sub GridViewChavesFora_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles GridViewChavesFora.CellDoubleClick

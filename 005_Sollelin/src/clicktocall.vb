@@ -52,6 +52,17 @@ Public Class clicktocall
 
     End Function
 
+    ''' <summary>
+    ''' Liga do ramal do operador para o número, pelo script do servidor web da central.
+    ''' </summary>
+    Public Function disca_telefone_estacao_usuario(numero As String) As String
+        Return call2phone("http", New Uri(tortaren.host_servidor_http).Authority, "", tortaren.UserConfig.telefonia_numero_ramal, "Usuario", numero)
+    End Function
+
+    Public Function disca_telefone_estacao_cliente(numero As String) As String
+        Return call2phone("http", New Uri(tortaren.host_servidor_http).Authority, "", tortaren.UserConfig.telefonia_numero_ramal, "Cliente", numero)
+    End Function
+
 #Region "Campanhas Discador"
 
 #End Region

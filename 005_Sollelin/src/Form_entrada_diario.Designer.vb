@@ -1,0 +1,136 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class Form_entrada_diario
+    Inherits System.Windows.Forms.Form
+
+    'Descartar substituições de formulário para limpar a lista de componentes.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Exigido pelo Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'OBSERVAÇÃO: o procedimento a seguir é exigido pelo Windows Form Designer
+    'Ele pode ser modificado usando o Windows Form Designer.  
+    'Não o modifique usando o editor de códigos.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.bt_cancela = New System.Windows.Forms.Button()
+        Me.bt_confirma = New System.Windows.Forms.Button()
+        Me.txt_titulo = New System.Windows.Forms.TextBox()
+        Me.txt_entrada = New System.Windows.Forms.TextBox()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.PictureBox1 = New System.Windows.Forms.PictureBox()
+        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'bt_cancela
+        '
+        Me.bt_cancela.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.bt_cancela.Image = My.Resources.Resources.bt_cancela_32
+        Me.bt_cancela.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.bt_cancela.Location = New System.Drawing.Point(582, 99)
+        Me.bt_cancela.Name = "bt_cancela"
+        Me.bt_cancela.Size = New System.Drawing.Size(96, 37)
+        Me.bt_cancela.TabIndex = 4
+        Me.bt_cancela.Text = "Cancelar"
+        Me.bt_cancela.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.bt_cancela.UseVisualStyleBackColor = True
+        '
+        'bt_confirma
+        '
+        Me.bt_confirma.Image = My.Resources.Resources.bt_confirma_32
+        Me.bt_confirma.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.bt_confirma.Location = New System.Drawing.Point(582, 56)
+        Me.bt_confirma.Name = "bt_confirma"
+        Me.bt_confirma.Size = New System.Drawing.Size(96, 37)
+        Me.bt_confirma.TabIndex = 3
+        Me.bt_confirma.Text = "Confirmar"
+        Me.bt_confirma.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.bt_confirma.UseVisualStyleBackColor = True
+        '
+        'txt_titulo
+        '
+        Me.txt_titulo.Location = New System.Drawing.Point(94, 28)
+        Me.txt_titulo.MaxLength = 100
+        Me.txt_titulo.Name = "txt_titulo"
+        Me.txt_titulo.Size = New System.Drawing.Size(482, 20)
+        Me.txt_titulo.TabIndex = 1
+        '
+        'txt_entrada
+        '
+        Me.txt_entrada.Location = New System.Drawing.Point(94, 74)
+        Me.txt_entrada.Multiline = True
+        Me.txt_entrada.Name = "txt_entrada"
+        Me.txt_entrada.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
+        Me.txt_entrada.Size = New System.Drawing.Size(482, 62)
+        Me.txt_entrada.TabIndex = 2
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Location = New System.Drawing.Point(94, 12)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(35, 13)
+        Me.Label1.TabIndex = 5
+        Me.Label1.Text = "Título"
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.Location = New System.Drawing.Point(94, 58)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(44, 13)
+        Me.Label2.TabIndex = 6
+        Me.Label2.Text = "Entrada"
+        '
+        'PictureBox1
+        '
+        Me.PictureBox1.Image = My.Resources.Resources.bt_diario
+        Me.PictureBox1.Location = New System.Drawing.Point(10, 37)
+        Me.PictureBox1.Name = "PictureBox1"
+        Me.PictureBox1.Size = New System.Drawing.Size(76, 76)
+        Me.PictureBox1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.CenterImage
+        Me.PictureBox1.TabIndex = 7
+        Me.PictureBox1.TabStop = False
+        '
+        'Form_entrada_diario
+        '
+        Me.AcceptButton = Me.bt_confirma
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.CancelButton = Me.bt_cancela
+        Me.ClientSize = New System.Drawing.Size(684, 144)
+        Me.Controls.Add(Me.PictureBox1)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.txt_entrada)
+        Me.Controls.Add(Me.txt_titulo)
+        Me.Controls.Add(Me.bt_cancela)
+        Me.Controls.Add(Me.bt_confirma)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
+        Me.Name = "Form_entrada_diario"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Nova entrada no diário"
+        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+
+    Friend WithEvents bt_cancela As Button
+    Friend WithEvents bt_confirma As Button
+    Friend WithEvents txt_titulo As TextBox
+    Friend WithEvents txt_entrada As TextBox
+    Friend WithEvents Label1 As Label
+    Friend WithEvents Label2 As Label
+    Friend WithEvents PictureBox1 As PictureBox
+End Class
