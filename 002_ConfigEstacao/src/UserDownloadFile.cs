@@ -110,13 +110,13 @@ namespace ConfigEstacao
                     // cancelled, so listeners get both.
                     Erro_download?.Invoke("Um erro ocorreu durante o download do arquivo. :\r\n  " + ex);
                     DownloadCompletoSafe invokeMethod = DownloadComplete;
-                    invokeMethod(cancelled: true);
+                    Invoke(invokeMethod, true);
                     return;
                 }
 
                 long contentLength = webResponse.ContentLength;
                 AlterarTextosSafe invokeMethod2 = AlterarTextos;
-                invokeMethod2(contentLength, 0, 0, 0.0);
+                Invoke(invokeMethod2, contentLength, 0, 0, 0.0);
                 // FileMode.Create overwrites any existing file at the destination.
                 FileStream fileStream = new FileStream(whereToSave, FileMode.Create);
                 int num = 0;
@@ -136,7 +136,7 @@ namespace ConfigEstacao
                     num += num3;
                     // Example: 2,048,000 of 4,096,000 bytes gives 50.
                     int percent = (int)((double)num / (double)contentLength * 100.0);
-                    invokeMethod2(contentLength, num, percent, speed);
+                    Invoke(invokeMethod2, contentLength, num, percent, speed);
                     // Progress is reported before this check, so the final count reaches the
                     // labels even on the last, empty read.
                     if (num3 == 0)
@@ -167,11 +167,11 @@ namespace ConfigEstacao
                 {
                     File.Delete(whereToSave);
                     DownloadCompletoSafe invokeMethod3 = DownloadComplete;
-                    invokeMethod3(cancelled: true);
+                    Invoke(invokeMethod3, true);
                     return;
                 }
                 DownloadCompletoSafe invokeMethod4 = DownloadComplete;
-                invokeMethod4(cancelled: false);
+                Invoke(invokeMethod4, false);
             }
             catch (Exception ex)
             {
