@@ -68,7 +68,7 @@ namespace ConfigEstacao
 		}
 
 		/// <summary>
-		/// The control raises its events on its worker thread; the text box is written on the
+		/// The control raises Erro_download on its worker thread; the text box is written on the
 		/// form's thread.
 		/// </summary>
 		private void escrever(string texto)
