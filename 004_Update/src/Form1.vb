@@ -334,9 +334,8 @@ Public Class Form1
             whereToSave = My.Application.Info.DirectoryPath & "\imagens\mosaico.exe"
             lblsloc.Text = whereToSave
 
-            Dim bgworker As New System.ComponentModel.BackgroundWorker
-            AddHandler bgworker.DoWork, AddressOf BackgroundWorker1_DoWork
-            bgworker.RunWorkerAsync()
+            BackgroundWorker1 = New System.ComponentModel.BackgroundWorker With {.WorkerSupportsCancellation = True}
+            BackgroundWorker1.RunWorkerAsync()
             saida.atualizar_mosaico = 0
         ElseIf (saida.atualizar_viewpopup = 1) Then
             TextBox1.AppendText("Baixando viewpopup.exe  ")
@@ -344,9 +343,8 @@ Public Class Form1
             whereToSave = My.Application.Info.DirectoryPath & "\imagens\viewpopup.exe"
             lblsloc.Text = whereToSave
 
-            Dim bgworker As New System.ComponentModel.BackgroundWorker
-            AddHandler bgworker.DoWork, AddressOf BackgroundWorker1_DoWork
-            bgworker.RunWorkerAsync()
+            BackgroundWorker1 = New System.ComponentModel.BackgroundWorker With {.WorkerSupportsCancellation = True}
+            BackgroundWorker1.RunWorkerAsync()
             saida.atualizar_viewpopup = 0
         ElseIf (saida.atualizar_viewrecord = 1) Then
             TextBox1.AppendText("Baixando VIewRecord.exe ")
@@ -354,9 +352,8 @@ Public Class Form1
             whereToSave = My.Application.Info.DirectoryPath & "\imagens\ViewRecord.exe"
             lblsloc.Text = whereToSave
 
-            Dim bgworker As New System.ComponentModel.BackgroundWorker
-            AddHandler bgworker.DoWork, AddressOf BackgroundWorker1_DoWork
-            bgworker.RunWorkerAsync()
+            BackgroundWorker1 = New System.ComponentModel.BackgroundWorker With {.WorkerSupportsCancellation = True}
+            BackgroundWorker1.RunWorkerAsync()
             saida.atualizar_viewrecord = 0
         ElseIf (saida.estacao = 1) Then
             TextBox1.AppendText("Baixando Estação.exe   ")
@@ -365,9 +362,8 @@ Public Class Form1
             whereToSave = My.Application.Info.DirectoryPath & "\TORTAREN Estação.exe"
             lblsloc.Text = whereToSave
 
-            Dim bgworker As New System.ComponentModel.BackgroundWorker
-            AddHandler bgworker.DoWork, AddressOf BackgroundWorker1_DoWork
-            bgworker.RunWorkerAsync()
+            BackgroundWorker1 = New System.ComponentModel.BackgroundWorker With {.WorkerSupportsCancellation = True}
+            BackgroundWorker1.RunWorkerAsync()
             saida.estacao = 0
         Else
             btCancelar.Enabled = False
