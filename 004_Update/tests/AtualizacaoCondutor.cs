@@ -11,7 +11,7 @@ namespace Update.Tests
     /// <summary>
     /// Run by the tests as a process of its own, since the updater ends its process (End): starts the
     /// updater through its entry point and plays the user on its windows as the arguments say
-    /// (aceitar or recusar, cancelar, sair), printing what it sees. Started with no arguments it stands
+    /// (aceitar or recusar; cancelar, then sair once the download is cancelled), printing what it sees. Started with no arguments it stands
     /// for the station that the updater downloads and starts, and says so.
     /// </summary>
     static class AtualizacaoCondutor
@@ -34,7 +34,7 @@ namespace Update.Tests
             Iniciar();
         }
 
-        // Apart from Main, so that the station's run (a copy of this file) needs no updater beside it.
+        // Apart from Main, so that the station's run (a copy of this assembly) needs no updater beside it.
         [MethodImpl(MethodImplOptions.NoInlining)]
         static void Iniciar() => typeof(Form1).Assembly.EntryPoint.Invoke(null, null);
 
@@ -59,7 +59,7 @@ namespace Update.Tests
                 Dizer("cancelar | " + Estado(principal));
                 Clicar(principal, "btCancelar");
             }
-            else if (roteiro.Contains("sair") && !saiu && (!roteiro.Contains("cancelar") || cancelou && Controle(principal, "btDownload").Enabled))
+            else if (roteiro.Contains("sair") && !saiu && cancelou && Controle(principal, "btDownload").Enabled)
             {
                 saiu = true;
                 Dizer("sair | " + Estado(principal));
