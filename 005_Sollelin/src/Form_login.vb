@@ -39,6 +39,14 @@ Public Class Form_login
         tortaren.UserConfig = sessao.perfil_usuario(0)
         tortaren.Configuracoes = configuracoes.Rows(0)
 
+        ' The screens of TORTAREN Imagens, listed in the camera menus when the module is on.
+        If CBool(tortaren.Configuracoes("imagens_ativo")) Then
+            Dim telas As Modelos._v3._resposta_telas = Await ConsultaTelas()
+            If telas.codigo = 200 Then
+                tortaren.imagens_telas = telas.dados
+            End If
+        End If
+
         Me.DialogResult = DialogResult.OK
 
     End Sub
@@ -94,6 +102,23 @@ Public Class Form_login
         Catch ex As Exception
             lbl_log.Text = "Configurações da estação: " & ex.Message
             Return New DataTable
+        End Try
+    End Function
+
+    Private Async Function ConsultaTelas() As Task(Of Modelos._v3._resposta_telas)
+        Try
+            Dim httpRequest_ As HttpWebRequest = CType(WebRequest.Create("http://" + host_servidor + "/api/v3/imagens/telas/"), HttpWebRequest)
+            httpRequest_.Method = "GET"
+            httpRequest_.ContentType = "Application/json"
+            httpRequest_.Headers("Authorization") = "Basic " + Convert.ToBase64String(Encoding.Default.GetBytes(api_usuario & ":" & api_senha))
+
+            Dim reader As New StreamReader(httpRequest_.GetResponse().GetResponseStream)
+            Dim resposta As String = Await reader.ReadToEndAsync()
+
+            Return JsonConvert.DeserializeObject(Of Modelos._v3._resposta_telas)(resposta)
+        Catch ex As Exception
+            lbl_log.Text = "Telas TORTAREN Imagens: " & ex.Message
+            Return New Modelos._v3._resposta_telas With {.codigo = 501, .mensagem = ex.Message}
         End Try
     End Function
 

@@ -3,7 +3,7 @@
 // history, key movements, KEY-ID devices, occurrence read/save, waiting reasons, quick reports,
 // client users, and the plain web pages under /in/monitoramento/. State: dados/estacao.json.
 // Routes chosen here because the code names none: POST /api/v3/login/, GET /api/v3/estacao/configuracoes/,
-// GET /api/v3/versao/.
+// GET /api/v3/versao/, GET /api/v3/imagens/telas/.
 using System;
 using System.Globalization;
 using System.Linq;
@@ -54,6 +54,10 @@ namespace Servidor
             var v = Colecao("versao").FirstOrDefault();
             return v == null ? Envelope(404, "Versão não cadastrada", null) : Envelope(200, "OK", v);
         }
+
+        /// <summary>_v3._resposta_telas: the screens of TORTAREN Imagens (collection "imagens_telas").</summary>
+        [Rota("GET", "/api/v3/imagens/telas/")]
+        object ImagensTelas(Pedido p) => Envelope(200, "OK", Colecao("imagens_telas"));
 
         // ---------------- holidays, supervision, activity log ----------------
 
