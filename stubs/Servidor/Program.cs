@@ -121,7 +121,7 @@ namespace Servidor
             ctx.Response.StatusCode = status;
             if (!(resposta is byte[])) ctx.Response.ContentType = resposta is string ? "text/plain; charset=utf-8" : "application/json; charset=utf-8";
             ctx.Response.ContentLength64 = corpo.Length;
-            try { ctx.Response.OutputStream.Write(corpo, 0, corpo.Length); ctx.Response.Close(); } catch (HttpListenerException) { }
+            try { ctx.Response.OutputStream.Write(corpo, 0, corpo.Length); ctx.Response.Close(); } catch (Exception e) when (e is HttpListenerException || e is IOException) { }
         }
 
         /// <summary>A file of the files folder, by path, ignoring the case of the names.</summary>
