@@ -237,4 +237,25 @@ Partial Public Class ControlPaineisAlarme
     End Function
 #End Region
 
+    ''' <summary>
+    ''' Refreshes the tree of an open tab from the new paineis_alarme: names, icons and menus. The
+    ''' builders re-add every node their Find lookups return to its parent, so the old nodes are
+    ''' taken out of the tree first and CarregarAsync builds them again; the selected node is kept
+    ''' by name.
+    ''' </summary>
+    Public Async Function Update_Async() As Task(Of Boolean)
+        Dim selecionado As String = ""
+        If TreeView_areas.SelectedNode IsNot Nothing Then selecionado = TreeView_areas.SelectedNode.Name
+
+        TreeView_areas.BeginUpdate()
+        TreeView_areas.Nodes.Clear()
+        Dim resultado As Boolean = Await CarregarAsync()
+        TreeView_areas.EndUpdate()
+
+        Dim no = TreeView_areas.Nodes.Find(selecionado, True)
+        If selecionado <> "" And no.Length > 0 Then TreeView_areas.SelectedNode = no(0)
+
+        Return resultado
+    End Function
+
 End Class
