@@ -103,19 +103,23 @@ Public Class ControlDGuard
 
     ''' <summary>
     ''' Opens the camera's RTSP stream in the popup viewer, with the arguments of
-    ''' MDI.Inicia_popup_RMTP: uri, title without spaces, 0.
+    ''' MDI.Inicia_popup_RMTP: uri, title without spaces, 0. The path is joined with Path.Combine,
+    ''' which also gives a path the viewer starts from under Mono.
     ''' </summary>
     Private Sub grid_cameras_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles grid_cameras.CellDoubleClick
         If e.RowIndex = -1 Then Exit Sub
 
-        If My.Computer.FileSystem.FileExists(Environment.CurrentDirectory + "\Imagens\popupViewRMTP.exe") Then
+        Dim pasta As String = Path.Combine(Environment.CurrentDirectory, "Imagens")
+        Dim exe As String = Path.Combine(pasta, "popupViewRMTP.exe")
+
+        If File.Exists(exe) Then
             Dim linha As DataGridViewRow = grid_cameras.Rows(e.RowIndex)
             Dim rtsp As String = "rtsp://" & dGuardUsuario & ":" & dGuardSenha & "@" & dGuardHost & ":" & dGuardPortaRTSP & "/" & linha.Cells(0).Value
             Dim titulo As String = CStr(linha.Cells(1).Value).Replace(" ", "_")
 
             Dim myProcess As New Process
-            myProcess.StartInfo.WorkingDirectory = Environment.CurrentDirectory + "\Imagens\"
-            myProcess.StartInfo.FileName = Environment.CurrentDirectory + "\Imagens\popupViewRMTP.exe"
+            myProcess.StartInfo.WorkingDirectory = pasta
+            myProcess.StartInfo.FileName = exe
             myProcess.StartInfo.Arguments = rtsp & " " & titulo & " 0"
             myProcess.Start()
             RaiseEvent log("D-Guard: câmera " & titulo)

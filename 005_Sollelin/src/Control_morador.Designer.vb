@@ -22,10 +22,10 @@ Partial Class Control_morador
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me.ToolStrip4 = New System.Windows.Forms.ToolStrip()
-        Me.ToolStripLabel2 = New System.Windows.Forms.ToolStripLabel()
-        Me.txt_parametro_busca_usuarios = New System.Windows.Forms.ToolStripTextBox()
-        Me.lbl_status_busca_usuario = New System.Windows.Forms.ToolStripLabel()
+        Me.Panel_busca = New System.Windows.Forms.Panel()
+        Me.Label_busca = New System.Windows.Forms.Label()
+        Me.txt_parametro_busca_usuarios = New System.Windows.Forms.TextBox()
+        Me.lbl_status_busca_usuario = New System.Windows.Forms.Label()
         Me.SplitContainer5 = New System.Windows.Forms.SplitContainer()
         Me.grid_usuarios = New System.Windows.Forms.DataGridView()
         Me.id = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -48,7 +48,7 @@ Partial Class Control_morador
         Me.MyPanel_botoes = New Sollelin.MyPanel()
         Me.Button_voltar = New System.Windows.Forms.Button()
         Me.Button_avancar = New System.Windows.Forms.Button()
-        Me.ToolStrip4.SuspendLayout()
+        Me.Panel_busca.SuspendLayout()
         CType(Me.SplitContainer5, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SplitContainer5.Panel1.SuspendLayout()
         Me.SplitContainer5.Panel2.SuspendLayout()
@@ -60,27 +60,37 @@ Partial Class Control_morador
         Me.MyPanel_botoes.SuspendLayout()
         Me.SuspendLayout()
         '
-        'ToolStrip4
+        'Panel_busca
         '
-        Me.ToolStrip4.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripLabel2, Me.txt_parametro_busca_usuarios, Me.lbl_status_busca_usuario})
-        Me.ToolStrip4.Name = "ToolStrip4"
-        Me.ToolStrip4.Size = New System.Drawing.Size(486, 25)
-        Me.ToolStrip4.TabIndex = 0
+        Me.Panel_busca.Controls.Add(Me.lbl_status_busca_usuario)
+        Me.Panel_busca.Controls.Add(Me.txt_parametro_busca_usuarios)
+        Me.Panel_busca.Controls.Add(Me.Label_busca)
+        Me.Panel_busca.Dock = System.Windows.Forms.DockStyle.Top
+        Me.Panel_busca.Name = "Panel_busca"
+        Me.Panel_busca.Padding = New System.Windows.Forms.Padding(3)
+        Me.Panel_busca.Size = New System.Drawing.Size(486, 27)
+        Me.Panel_busca.TabIndex = 0
         '
-        'ToolStripLabel2
+        'Label_busca
         '
-        Me.ToolStripLabel2.Name = "ToolStripLabel2"
-        Me.ToolStripLabel2.Text = "Busca Morador:"
+        Me.Label_busca.AutoSize = True
+        Me.Label_busca.Dock = System.Windows.Forms.DockStyle.Left
+        Me.Label_busca.Name = "Label_busca"
+        Me.Label_busca.Padding = New System.Windows.Forms.Padding(0, 3, 0, 0)
+        Me.Label_busca.Text = "Busca Morador:"
         '
         'txt_parametro_busca_usuarios
         '
+        Me.txt_parametro_busca_usuarios.Dock = System.Windows.Forms.DockStyle.Left
         Me.txt_parametro_busca_usuarios.Name = "txt_parametro_busca_usuarios"
-        Me.txt_parametro_busca_usuarios.Size = New System.Drawing.Size(200, 25)
-        Me.txt_parametro_busca_usuarios.ToolTipText = "Nome ou apartamento do morador"
+        Me.txt_parametro_busca_usuarios.Size = New System.Drawing.Size(200, 20)
+        Me.txt_parametro_busca_usuarios.TabIndex = 0
         '
         'lbl_status_busca_usuario
         '
+        Me.lbl_status_busca_usuario.Dock = System.Windows.Forms.DockStyle.Fill
         Me.lbl_status_busca_usuario.Name = "lbl_status_busca_usuario"
+        Me.lbl_status_busca_usuario.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'SplitContainer5
         '
@@ -305,11 +315,11 @@ Partial Class Control_morador
         Me.Controls.Add(Me.Panel2)
         Me.Controls.Add(Me.Panel_opcoes)
         Me.Controls.Add(Me.MyPanel_botoes)
-        Me.Controls.Add(Me.ToolStrip4)
+        Me.Controls.Add(Me.Panel_busca)
         Me.Name = "Control_morador"
         Me.Size = New System.Drawing.Size(486, 383)
-        Me.ToolStrip4.ResumeLayout(False)
-        Me.ToolStrip4.PerformLayout()
+        Me.Panel_busca.ResumeLayout(False)
+        Me.Panel_busca.PerformLayout()
         Me.SplitContainer5.Panel1.ResumeLayout(False)
         Me.SplitContainer5.Panel2.ResumeLayout(False)
         CType(Me.SplitContainer5, System.ComponentModel.ISupportInitialize).EndInit()
@@ -326,10 +336,10 @@ Partial Class Control_morador
 
     End Sub
 
-    Friend WithEvents ToolStrip4 As System.Windows.Forms.ToolStrip
-    Friend WithEvents ToolStripLabel2 As System.Windows.Forms.ToolStripLabel
-    Friend WithEvents txt_parametro_busca_usuarios As System.Windows.Forms.ToolStripTextBox
-    Friend WithEvents lbl_status_busca_usuario As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents Panel_busca As System.Windows.Forms.Panel
+    Friend WithEvents Label_busca As System.Windows.Forms.Label
+    Friend WithEvents txt_parametro_busca_usuarios As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_status_busca_usuario As System.Windows.Forms.Label
     Friend WithEvents SplitContainer5 As System.Windows.Forms.SplitContainer
     Friend WithEvents grid_usuarios As System.Windows.Forms.DataGridView
     Friend WithEvents id As System.Windows.Forms.DataGridViewTextBoxColumn
