@@ -28,7 +28,7 @@ Public Class Form_alerta_update
         myprocess = Nothing
 
         Dim myprocessstartinfo As New ProcessStartInfo
-        myprocessstartinfo.FileName = My.Application.Info.DirectoryPath & "\" & bin_update
+        myprocessstartinfo.FileName = IO.Path.Combine(My.Application.Info.DirectoryPath, bin_update)
 
 
         ' Major version 6 and above is Vista or later, where "runas" brings up the elevation

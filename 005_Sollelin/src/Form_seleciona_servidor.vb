@@ -85,6 +85,9 @@ Public Class Form_seleciona_servidor
         Dim release_servidor As Integer
         If Integer.TryParse(versao.dados.versao.Replace(".", ""), release_servidor) AndAlso release_servidor > release_atualizacao Then
             Dim alerta_update As New Form_alerta_update
+            alerta_update.Label_titulo.Text = versao.dados.CompanyName & " - " & versao.dados.ProductName
+            alerta_update.Label_nova_versao.Text = "Nova versão " & versao.dados.versao & " (instalada: " & My.Application.Info.Version.ToString & ")"
+            alerta_update.Label_nota.Text = versao.mensagem
             ' Update starts update.exe and ends the station; the other button carries on.
             alerta_update.ShowDialog(Me)
         End If

@@ -47,12 +47,12 @@ namespace Servidor
         [Rota("GET", "/api/v3/estacao/configuracoes/")]
         object Configuracoes(Pedido p) => Colecao("configuracoes");
 
-        /// <summary>resposta_versao: the station version the server distributes.</summary>
+        /// <summary>resposta_versao: the station version the server distributes; mensagem carries its notes.</summary>
         [Rota("GET", "/api/v3/versao/")]
         object Versao(Pedido p)
         {
             var v = Colecao("versao").FirstOrDefault();
-            return v == null ? Envelope(404, "Versão não cadastrada", null) : Envelope(200, "OK", v);
+            return v == null ? Envelope(404, "Versão não cadastrada", null) : Envelope(200, (string)v["nota"] ?? "", v);
         }
 
         /// <summary>_v3._resposta_telas: the screens of TORTAREN Imagens (collection "imagens_telas").</summary>
