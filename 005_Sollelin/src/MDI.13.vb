@@ -53,7 +53,6 @@ Partial Public Class MDI
 #Region "Comandos painel e TORTAREN Imagens"
     Public Async Function enviar_comando_tortaren_imagens(comando As ComandoHSL) As Task(Of String)
         Dim retorno = Await AcaoServidor("POST", "/api/v3/imagens/comando/", JsonConvert.SerializeObject(comando))
-        If retorno.codigo <> 200 Then tortaren.log_local("TORTAREN Imagens: " & retorno.mensagem)
         Return retorno.codigo.ToString
     End Function
 
