@@ -28,8 +28,6 @@ namespace Sollelin.Tests
             livre.Stop();
             Servidor = new Servidor.Servidor(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "dados"), null);
             Servidor.Iniciar(porta);
-            // tortaren.log_local writes to C:\TORTAREN\Estação\logs\, which MONO_IOMAP maps below the working folder.
-            Directory.CreateDirectory(Path.Combine(Environment.CurrentDirectory, "C:", "TORTAREN", "Estação", "logs"));
             Host = "127.0.0.1:" + porta;
         }
 
