@@ -250,9 +250,13 @@ Partial Public Class MDI
         If e.Button = MouseButtons.Right Then MenuStrip_sinc_painel.Show(TabControl_areas, e.Location)
     End Sub
 
+    ''' <summary>
+    ''' A aba de manutenções do cliente aberto recarrega o histórico (LimparGrids zera
+    ''' lbl_IDCliente antes de remover as abas do cliente anterior).
+    ''' </summary>
     Private Sub TabControl_areas_Selected(sender As Object, e As TabControlEventArgs) Handles TabControl_areas.Selected
-        If e.TabPage IsNot Nothing AndAlso e.TabPage.Name.StartsWith("TabManutencoes") Then
-            CarregaCliente_Historico_(CInt(e.TabPage.Name.Substring("TabManutencoes".Length)))
+        If e.TabPage IsNot Nothing AndAlso e.TabPage.Name = "TabManutencoes" & lbl_IDCliente.Text Then
+            CarregaCliente_Historico_(CInt(lbl_IDCliente.Text))
         End If
     End Sub
 #End Region
@@ -264,7 +268,7 @@ Partial Public Class MDI
     End Sub
 
     Private Sub Browser_SourceChanged(sender As Object, e As CoreWebView2SourceChangedEventArgs) Handles Browser_intra.SourceChanged, Browser_mapa.SourceChanged
-        mostra_log(DirectCast(sender, Microsoft.Web.WebView2.WinForms.WebView2).Source.AbsoluteUri)
+        mostra_log(DirectCast(sender, Microsoft.Web.WebView2.WinForms.WebView2).CoreWebView2.StatusBarText)
     End Sub
 
     ''' <summary>
@@ -650,6 +654,7 @@ Partial Public Class MDI
             mnu_oc_cancelar_vtr.Visible = (oc.status = 2)
             mnu_oc_vtr_local.Visible = (oc.status = 2)
             mnu_oc_tira_espera.Visible = False
+            mnu_oc_vistoria.Visible = False
             mnu_oc_fim_vistoria.Visible = False
         End If
 
