@@ -252,8 +252,10 @@ Partial Public Class ControlPaineisAlarme
         Dim resultado As Boolean = Await CarregarAsync()
         TreeView_areas.EndUpdate()
 
-        Dim no = TreeView_areas.Nodes.Find(selecionado, True)
-        If selecionado <> "" And no.Length > 0 Then TreeView_areas.SelectedNode = no(0)
+        If selecionado <> "" Then
+            Dim no = TreeView_areas.Nodes.Find(selecionado, True)
+            If no.Length > 0 Then TreeView_areas.SelectedNode = no(0)
+        End If
 
         Return resultado
     End Function
