@@ -39,12 +39,12 @@ Partial Class Control_morador
         Me.Label_nome = New System.Windows.Forms.Label()
         Me.Radio_chegada = New System.Windows.Forms.RadioButton()
         Me.Radio_saida = New System.Windows.Forms.RadioButton()
-        Me.Panel_opcoes = New System.Windows.Forms.Panel()
-        Me.radio_comentario = New System.Windows.Forms.RadioButton()
-        Me.Radio_incendio = New System.Windows.Forms.RadioButton()
-        Me.radio_policia = New System.Windows.Forms.RadioButton()
-        Me.radio_vtr = New System.Windows.Forms.RadioButton()
+        Me.Panel_opcoes = New System.Windows.Forms.FlowLayoutPanel()
         Me.radio_contato_cliente = New System.Windows.Forms.RadioButton()
+        Me.radio_vtr = New System.Windows.Forms.RadioButton()
+        Me.radio_policia = New System.Windows.Forms.RadioButton()
+        Me.Radio_incendio = New System.Windows.Forms.RadioButton()
+        Me.radio_comentario = New System.Windows.Forms.RadioButton()
         Me.MyPanel_botoes = New Sollelin.MyPanel()
         Me.Button_voltar = New System.Windows.Forms.Button()
         Me.Button_avancar = New System.Windows.Forms.Button()
@@ -68,7 +68,7 @@ Partial Class Control_morador
         Me.Panel_busca.Dock = System.Windows.Forms.DockStyle.Top
         Me.Panel_busca.Name = "Panel_busca"
         Me.Panel_busca.Padding = New System.Windows.Forms.Padding(3)
-        Me.Panel_busca.Size = New System.Drawing.Size(486, 27)
+        Me.Panel_busca.Size = New System.Drawing.Size(486, 26)
         Me.Panel_busca.TabIndex = 0
         '
         'Label_busca
@@ -99,7 +99,7 @@ Partial Class Control_morador
         Me.SplitContainer5.Name = "SplitContainer5"
         Me.SplitContainer5.Panel1.Controls.Add(Me.grid_usuarios)
         Me.SplitContainer5.Panel2.Controls.Add(Me.grid_telefones_usuario)
-        Me.SplitContainer5.Size = New System.Drawing.Size(486, 185)
+        Me.SplitContainer5.Size = New System.Drawing.Size(486, 120)
         Me.SplitContainer5.SplitterDistance = 300
         Me.SplitContainer5.TabIndex = 1
         '
@@ -118,7 +118,7 @@ Partial Class Control_morador
         Me.grid_usuarios.ReadOnly = True
         Me.grid_usuarios.RowHeadersVisible = False
         Me.grid_usuarios.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
-        Me.grid_usuarios.Size = New System.Drawing.Size(300, 185)
+        Me.grid_usuarios.Size = New System.Drawing.Size(300, 120)
         Me.grid_usuarios.TabIndex = 0
         '
         'id
@@ -164,7 +164,7 @@ Partial Class Control_morador
         Me.grid_telefones_usuario.ReadOnly = True
         Me.grid_telefones_usuario.RowHeadersVisible = False
         Me.grid_telefones_usuario.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
-        Me.grid_telefones_usuario.Size = New System.Drawing.Size(182, 185)
+        Me.grid_telefones_usuario.Size = New System.Drawing.Size(182, 120)
         Me.grid_telefones_usuario.TabIndex = 0
         '
         'descricao_telefone
@@ -188,7 +188,7 @@ Partial Class Control_morador
         Me.Panel2.Controls.Add(Me.Radio_saida)
         Me.Panel2.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.Panel2.Name = "Panel2"
-        Me.Panel2.Size = New System.Drawing.Size(486, 28)
+        Me.Panel2.Size = New System.Drawing.Size(486, 24)
         Me.Panel2.TabIndex = 2
         '
         'Label_nome
@@ -219,61 +219,56 @@ Partial Class Control_morador
         '
         'Panel_opcoes
         '
-        Me.Panel_opcoes.Controls.Add(Me.radio_comentario)
-        Me.Panel_opcoes.Controls.Add(Me.Radio_incendio)
-        Me.Panel_opcoes.Controls.Add(Me.radio_policia)
-        Me.Panel_opcoes.Controls.Add(Me.radio_vtr)
         Me.Panel_opcoes.Controls.Add(Me.radio_contato_cliente)
+        Me.Panel_opcoes.Controls.Add(Me.radio_vtr)
+        Me.Panel_opcoes.Controls.Add(Me.radio_policia)
+        Me.Panel_opcoes.Controls.Add(Me.Radio_incendio)
+        Me.Panel_opcoes.Controls.Add(Me.radio_comentario)
         Me.Panel_opcoes.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.Panel_opcoes.Name = "Panel_opcoes"
-        Me.Panel_opcoes.Padding = New System.Windows.Forms.Padding(6, 3, 3, 3)
-        Me.Panel_opcoes.Size = New System.Drawing.Size(486, 110)
+        Me.Panel_opcoes.Padding = New System.Windows.Forms.Padding(3, 0, 3, 0)
+        Me.Panel_opcoes.Size = New System.Drawing.Size(486, 48)
         Me.Panel_opcoes.TabIndex = 3
         '
-        'radio_comentario
+        'radio_contato_cliente
         '
-        Me.radio_comentario.AutoSize = True
-        Me.radio_comentario.Dock = System.Windows.Forms.DockStyle.Top
-        Me.radio_comentario.Name = "radio_comentario"
-        Me.radio_comentario.Padding = New System.Windows.Forms.Padding(4, 2, 4, 2)
-        Me.radio_comentario.Text = "Somente comentário"
-        Me.radio_comentario.UseVisualStyleBackColor = True
-        '
-        'Radio_incendio
-        '
-        Me.Radio_incendio.AutoSize = True
-        Me.Radio_incendio.Dock = System.Windows.Forms.DockStyle.Top
-        Me.Radio_incendio.Name = "Radio_incendio"
-        Me.Radio_incendio.Padding = New System.Windows.Forms.Padding(4, 2, 4, 2)
-        Me.Radio_incendio.Text = "Protocolo de Incêndio"
-        Me.Radio_incendio.UseVisualStyleBackColor = True
-        '
-        'radio_policia
-        '
-        Me.radio_policia.AutoSize = True
-        Me.radio_policia.Dock = System.Windows.Forms.DockStyle.Top
-        Me.radio_policia.Name = "radio_policia"
-        Me.radio_policia.Padding = New System.Windows.Forms.Padding(4, 2, 4, 2)
-        Me.radio_policia.Text = "Contactar as autoridades, (Policia, Bombeiros ou Emergência)"
-        Me.radio_policia.UseVisualStyleBackColor = True
+        Me.radio_contato_cliente.AutoSize = True
+        Me.radio_contato_cliente.Name = "radio_contato_cliente"
+        Me.radio_contato_cliente.Padding = New System.Windows.Forms.Padding(4, 2, 4, 2)
+        Me.radio_contato_cliente.Text = "Contactar o Cliente"
+        Me.radio_contato_cliente.UseVisualStyleBackColor = True
         '
         'radio_vtr
         '
         Me.radio_vtr.AutoSize = True
-        Me.radio_vtr.Dock = System.Windows.Forms.DockStyle.Top
         Me.radio_vtr.Name = "radio_vtr"
         Me.radio_vtr.Padding = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.radio_vtr.Text = "Enviar VTR (Agente Tatico)"
         Me.radio_vtr.UseVisualStyleBackColor = True
         '
-        'radio_contato_cliente
+        'radio_policia
         '
-        Me.radio_contato_cliente.AutoSize = True
-        Me.radio_contato_cliente.Dock = System.Windows.Forms.DockStyle.Top
-        Me.radio_contato_cliente.Name = "radio_contato_cliente"
-        Me.radio_contato_cliente.Padding = New System.Windows.Forms.Padding(4, 2, 4, 2)
-        Me.radio_contato_cliente.Text = "Contactar o Cliente"
-        Me.radio_contato_cliente.UseVisualStyleBackColor = True
+        Me.radio_policia.AutoSize = True
+        Me.radio_policia.Name = "radio_policia"
+        Me.radio_policia.Padding = New System.Windows.Forms.Padding(4, 2, 4, 2)
+        Me.radio_policia.Text = "Contactar as autoridades"
+        Me.radio_policia.UseVisualStyleBackColor = True
+        '
+        'Radio_incendio
+        '
+        Me.Radio_incendio.AutoSize = True
+        Me.Radio_incendio.Name = "Radio_incendio"
+        Me.Radio_incendio.Padding = New System.Windows.Forms.Padding(4, 2, 4, 2)
+        Me.Radio_incendio.Text = "Protocolo de Incêndio"
+        Me.Radio_incendio.UseVisualStyleBackColor = True
+        '
+        'radio_comentario
+        '
+        Me.radio_comentario.AutoSize = True
+        Me.radio_comentario.Name = "radio_comentario"
+        Me.radio_comentario.Padding = New System.Windows.Forms.Padding(4, 2, 4, 2)
+        Me.radio_comentario.Text = "Somente comentário"
+        Me.radio_comentario.UseVisualStyleBackColor = True
         '
         'MyPanel_botoes
         '
@@ -282,7 +277,7 @@ Partial Class Control_morador
         Me.MyPanel_botoes.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.MyPanel_botoes.Name = "MyPanel_botoes"
         Me.MyPanel_botoes.Padding = New System.Windows.Forms.Padding(3)
-        Me.MyPanel_botoes.Size = New System.Drawing.Size(486, 35)
+        Me.MyPanel_botoes.Size = New System.Drawing.Size(486, 32)
         Me.MyPanel_botoes.TabIndex = 4
         '
         'Button_voltar
@@ -291,7 +286,7 @@ Partial Class Control_morador
         Me.Button_voltar.Image = Global.Sollelin.My.Resources.Resources.bt_voltar
         Me.Button_voltar.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.Button_voltar.Name = "Button_voltar"
-        Me.Button_voltar.Size = New System.Drawing.Size(100, 29)
+        Me.Button_voltar.Size = New System.Drawing.Size(100, 26)
         Me.Button_voltar.Text = "Voltar"
         Me.Button_voltar.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Button_voltar.UseVisualStyleBackColor = True
@@ -302,7 +297,7 @@ Partial Class Control_morador
         Me.Button_avancar.Image = Global.Sollelin.My.Resources.Resources.bt_avancar
         Me.Button_avancar.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.Button_avancar.Name = "Button_avancar"
-        Me.Button_avancar.Size = New System.Drawing.Size(100, 29)
+        Me.Button_avancar.Size = New System.Drawing.Size(100, 26)
         Me.Button_avancar.Text = "Avançar"
         Me.Button_avancar.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Button_avancar.UseVisualStyleBackColor = True
@@ -317,7 +312,7 @@ Partial Class Control_morador
         Me.Controls.Add(Me.MyPanel_botoes)
         Me.Controls.Add(Me.Panel_busca)
         Me.Name = "Control_morador"
-        Me.Size = New System.Drawing.Size(486, 383)
+        Me.Size = New System.Drawing.Size(486, 250)
         Me.Panel_busca.ResumeLayout(False)
         Me.Panel_busca.PerformLayout()
         Me.SplitContainer5.Panel1.ResumeLayout(False)
@@ -353,12 +348,12 @@ Partial Class Control_morador
     Friend WithEvents Label_nome As System.Windows.Forms.Label
     Friend WithEvents Radio_chegada As System.Windows.Forms.RadioButton
     Friend WithEvents Radio_saida As System.Windows.Forms.RadioButton
-    Friend WithEvents Panel_opcoes As System.Windows.Forms.Panel
-    Friend WithEvents radio_comentario As System.Windows.Forms.RadioButton
-    Friend WithEvents Radio_incendio As System.Windows.Forms.RadioButton
-    Friend WithEvents radio_policia As System.Windows.Forms.RadioButton
-    Friend WithEvents radio_vtr As System.Windows.Forms.RadioButton
+    Friend WithEvents Panel_opcoes As System.Windows.Forms.FlowLayoutPanel
     Friend WithEvents radio_contato_cliente As System.Windows.Forms.RadioButton
+    Friend WithEvents radio_vtr As System.Windows.Forms.RadioButton
+    Friend WithEvents radio_policia As System.Windows.Forms.RadioButton
+    Friend WithEvents Radio_incendio As System.Windows.Forms.RadioButton
+    Friend WithEvents radio_comentario As System.Windows.Forms.RadioButton
     Friend WithEvents MyPanel_botoes As Sollelin.MyPanel
     Friend WithEvents Button_voltar As System.Windows.Forms.Button
     Friend WithEvents Button_avancar As System.Windows.Forms.Button
