@@ -934,7 +934,8 @@ Partial Public Class MDI
 
     Private Sub ControlCFTV_Open_controles_ptz(descricao As String, _cam As CameraItem)
         If _controles Is Nothing OrElse _controles.IsDisposed Then _controles = New Form_p2p_controles_ptz
-        _controles.Text = descricao
+        _controles.MDI_ = Me
+        _controles.carrega_camera(descricao, _cam)
         _controles.Show()
     End Sub
 
