@@ -37,6 +37,7 @@ Partial Public Class MDI
             receiveStream = New StreamReader(response.GetResponseStream())
 
             leitor = Await receiveStream.ReadToEndAsync()
+            response.Close()
 
             Return JsonConvert.DeserializeObject(Of Modelos.resposta)(leitor)
 
@@ -73,6 +74,7 @@ Partial Public Class MDI
             Dim stTexto As String
 
             stTexto = Await receiveStream.ReadToEndAsync()
+            response.Close()
 
 
             If stTexto.Length > 3 And stTexto.ToString <> "401" Then
@@ -163,6 +165,7 @@ Partial Public Class MDI
                 receiveStream = New StreamReader(response.GetResponseStream())
 
                 leitor = Await receiveStream.ReadToEndAsync()
+                response.Close()
 
                 Dim retorno = Newtonsoft.Json.JsonConvert.DeserializeObject(Of Dictionary(Of String, String))(leitor)
 
@@ -218,6 +221,7 @@ Partial Public Class MDI
                 receiveStream = New StreamReader(response.GetResponseStream())
 
                 leitor = Await receiveStream.ReadToEndAsync()
+                response.Close()
 
                 Dim retorno = Newtonsoft.Json.JsonConvert.DeserializeObject(Of Dictionary(Of String, String))(leitor)
 

@@ -72,6 +72,7 @@ Partial Public Class MDI
             reader = New StreamReader(response.GetResponseStream())
             Dim valor As String
             valor = Await reader.ReadToEndAsync
+            response.Close()
             Return valor
 
         Catch ex As Exception
@@ -155,6 +156,7 @@ Partial Public Class MDI
             reader = New StreamReader(response.GetResponseStream())
 
             servidor_status = Await reader.ReadToEndAsync
+            response.Close()
 
 
             ' A body of 3 characters or fewer, such as "401", is not deserialized, and a default

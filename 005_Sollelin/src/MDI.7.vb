@@ -446,6 +446,7 @@ Partial Public Class MDI
 
             Dim reader = New StreamReader(response.GetResponseStream())
             Dim strOut As String = reader.ReadToEnd()
+            response.Close()
 
             If strOut.ToString() <> "401" Then
 

@@ -75,6 +75,7 @@ Partial Public Class MDI
             httpResponse = DirectCast(httpRequest.GetResponse(), HttpWebResponse)
             sr_texto = New StreamReader(httpResponse.GetResponseStream())
             Dim jsonResp As String = Await sr_texto.ReadToEndAsync()
+            httpResponse.Close()
             Dim cliente As _Cliente_novo = JsonConvert.DeserializeObject(Of _Cliente_novo)(jsonResp)
 
             Return cliente
@@ -103,6 +104,7 @@ Partial Public Class MDI
             httpResponse = DirectCast(httpRequest.GetResponse(), HttpWebResponse)
             sr_texto = New StreamReader(httpResponse.GetResponseStream())
             Dim jsonResp As String = Await sr_texto.ReadToEndAsync()
+            httpResponse.Close()
             Dim cliente As _Cliente_novo_historico = JsonConvert.DeserializeObject(Of _Cliente_novo_historico)(jsonResp)
             Return cliente
         Catch ex As Exception

@@ -14,8 +14,9 @@ using Xunit;
 namespace Sollelin.Tests
 {
     /// <summary>
-    /// The main window's loaders (MDI.12.vb) against the server stand-in running in this process: one
-    /// MDI lives on its own UI thread with a message loop, and the tests act on it through Invoke.
+    /// The main window's loaders (MDI.12.vb) against the server stand-in running in this process. As in
+    /// the other 005 tests, the window lives on the test thread, which pumps its messages while waiting
+    /// (Mono sends every WinForms async continuation to one thread).
     /// </summary>
     public class MDI_CarregamentosTests : IClassFixture<MDI_CarregamentosTests.Estacao>
     {
@@ -23,11 +24,13 @@ namespace Sollelin.Tests
         {
             public readonly Servidor.Servidor Servidor;
             public readonly string Host;
-            public MDI Mdi;
+            MDI mdi;
+            readonly string pastaAnterior;
 
             public Estacao()
             {
-                // tortaren.log_local writes to "C:\TORTAREN\...", a plain folder name here: keep it out of the project.
+                // tortaren.log_local writes "C:\TORTAREN\..." names into the working folder: keep them out of the project.
+                pastaAnterior = Environment.CurrentDirectory;
                 Environment.CurrentDirectory = Path.GetTempPath();
                 var livre = new TcpListener(IPAddress.Loopback, 0);
                 livre.Start();
@@ -35,49 +38,58 @@ namespace Sollelin.Tests
                 livre.Stop();
                 Servidor = new Servidor.Servidor(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "dados"), null);
                 Servidor.Iniciar(porta);
-                Host = tortaren.host_servidor = "127.0.0.1:" + porta;
+                Host = "127.0.0.1:" + porta;
+            }
+
+            public MDI Mdi
+            {
+                get
+                {
+                    if (mdi == null)
+                    {
+                        mdi = new MDI();
+                        var _ = mdi.Handle;
+                    }
+                    return mdi;
+                }
+            }
+
+            /// <summary>The statics that login sets, pointed at this stand-in (other test classes change them).</summary>
+            public void Configurar()
+            {
+                tortaren.host_servidor = Host;
                 tortaren.UserConfig = new Modelos.SessaoLogin.perfil_Usuario_ { id = 1, nome = "Operador" };
                 tortaren.Configuracoes = Servidor.Colecao("configuracoes").ToObject<DataTable>().Rows[0];
                 tortaren.imagens_telas = Servidor.Colecao("imagens_telas").ToObject<System.Collections.Generic.List<Modelos._v3.imagens_hls_tela>>();
-
-                var pronto = new ManualResetEventSlim();
-                var ui = new Thread(() =>
-                {
-                    Mdi = new MDI();
-                    var _ = Mdi.Handle;
-                    pronto.Set();
-                    Application.Run();
-                });
-                ui.SetApartmentState(ApartmentState.STA);
-                ui.IsBackground = true;
-                ui.Start();
-                pronto.Wait();
+                SynchronizationContext.SetSynchronizationContext(new WindowsFormsSynchronizationContext());
             }
 
-            public T Na<T>(Func<T> f) => (T)Mdi.Invoke(f);
-            public void Na(Action f) => Mdi.Invoke(f);
+            public T Na<T>(Func<T> f) => f();
+            public void Na(Action f) => f();
 
             public T Controle<T>(string nome) where T : Control => (T)Mdi.Controls.Find(nome, true)[0];
 
             public void Esperar(Func<bool> condicao)
             {
                 var fim = DateTime.Now.AddSeconds(20);
-                while (!Na(condicao))
+                while (!condicao())
                 {
                     Assert.True(DateTime.Now < fim, "a tela não chegou ao estado esperado");
-                    Thread.Sleep(50);
+                    Application.DoEvents();
+                    Thread.Sleep(20);
                 }
             }
 
             public void Dispose()
             {
-                Na(() => Application.ExitThread());
+                mdi?.Dispose();
                 Servidor.Parar();
+                Environment.CurrentDirectory = pastaAnterior;
             }
         }
 
         readonly Estacao e;
-        public MDI_CarregamentosTests(Estacao e) { this.e = e; }
+        public MDI_CarregamentosTests(Estacao e) { this.e = e; e.Configurar(); }
 
         [Fact]
         public void Fila_de_ocorrencias_mostra_as_abertas_nos_grupos_por_tipo()
@@ -120,7 +132,8 @@ namespace Sollelin.Tests
             e.Na(() => e.Mdi.carrega_eventos());
             e.Esperar(() => grade.Rows.Count == eventos.Count);
             e.Na(() => e.Mdi.carrega_eventos());
-            Thread.Sleep(500);
+            var fim = DateTime.Now.AddMilliseconds(500);
+            e.Esperar(() => DateTime.Now > fim);
 
             e.Na(() =>
             {
