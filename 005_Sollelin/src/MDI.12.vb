@@ -473,7 +473,7 @@ Partial Public Class MDI
         lbl_bairro_complemento.Text = c.bairro & " | " & c.complemento
         lbl_cidade_uf.Text = c.cidade & " - " & c.uf
         lbl_ponto_refe.Text = c.ponto_referencia
-        lbl_palavra_chave.Text = "PALAVRA CHAVE: " & c.palavra_chave
+        lbl_palavra_chave.Text = c.palavra_chave
         lbl_nome_empresa.Text = c.empresa
         lbl_cidade_uf_empresa.Text = c.cidade_empresa
         If Not String.IsNullOrEmpty(c.logo_empresa) Then img_logo_empresa.ImageLocation = c.logo_empresa
@@ -813,7 +813,7 @@ Partial Public Class MDI
 #Region "CFTV"
 
     ''' <summary>
-    ''' Cria a aba de imagens com o ControlCFTV; _insert a põe em primeiro e a seleciona.
+    ''' Cria a aba de imagens com o ControlCFTV; _insert a deixa selecionada.
     ''' </summary>
     Private Function CarregaCFTVCliente_CriaControle(_insert As Boolean) As ControlCFTV
         Dim aba As New TabPage With {.Text = "Imagens", .Name = "TabPageImagens", .Tag = "TabPageImagens", .ToolTipText = "Dispositivos de imagens!"}
@@ -835,12 +835,8 @@ Partial Public Class MDI
         aba.Controls.Add(controle)
 
         TabControl_areas.SuspendLayout()
-        If _insert Then
-            TabControl_areas.TabPages.Insert(0, aba)
-            TabControl_areas.SelectedTab = aba
-        Else
-            TabControl_areas.TabPages.Add(aba)
-        End If
+        TabControl_areas.TabPages.Add(aba)
+        If _insert Then TabControl_areas.SelectedTab = aba
         TabControl_areas.ResumeLayout()
         Return controle
     End Function

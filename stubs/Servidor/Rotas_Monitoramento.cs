@@ -115,10 +115,11 @@ namespace Servidor
                 if ((bool?)pa["bat"] == false) textos.Add("Bateria");
                 if ((bool?)pa["sirene"] == false) textos.Add("Sirene");
                 if (textos.Count == 0) continue;
-                var datas = ativas.Select(f => MonitoramentoData(pa[f.data])).Append(MonitoramentoData(pa["ultimo_evento"]));
+                // The latest date of an active flag; AC, battery and siren carry none, so the panel's last event.
+                var data = ativas.Count > 0 ? ativas.Max(f => MonitoramentoData(pa[f.data])) : MonitoramentoData(pa["ultimo_evento"]);
                 lista.Add(new JObject
                 {
-                    ["id"] = cad["ID"], ["data_falha"] = MonitoramentoTexto(datas.Max()), ["conta"] = cad["conta"],
+                    ["id"] = cad["ID"], ["data_falha"] = MonitoramentoTexto(data), ["conta"] = cad["conta"],
                     ["nome_fantazia"] = cad["nome_fantazia"], ["falhas"] = string.Join(", ", textos)
                 });
             }
