@@ -39,22 +39,14 @@ namespace Sollelin.Tests
                 Servidor.Iniciar(Porta);
                 tortaren.host_servidor = "127.0.0.1:" + Porta;
 
-                var pronto = new ManualResetEventSlim();
-                var ui = new Thread(() =>
-                {
-                    form = new Form { Size = new Size(700, 500) };
-                    form.Show();
-                    pronto.Set();
-                    Application.Run();
-                });
-                ui.SetApartmentState(ApartmentState.STA);
-                ui.IsBackground = true;
-                ui.Start();
-                pronto.Wait();
+                // The window lives on the test thread, as in the other 005 test classes: under Mono every
+                // WinForms await resumes on the thread that made the first control of the run.
+                form = new Form { Size = new Size(700, 500) };
+                form.Show();
             }
 
-            public T Na<T>(Func<T> f) => (T)form.Invoke(f);
-            public void Na(Action f) => form.Invoke(f);
+            public T Na<T>(Func<T> f) => f();
+            public void Na(Action f) => f();
 
             /// <summary>Creates the control on the UI thread and puts it alone on the window.</summary>
             public T Mostrar<T>(Func<T> criar) where T : Control => Na(() =>
@@ -69,10 +61,11 @@ namespace Sollelin.Tests
             public void Esperar(Func<bool> condicao)
             {
                 var fim = DateTime.Now.AddSeconds(20);
-                while (!Na(condicao))
+                while (!condicao())
                 {
                     Assert.True(DateTime.Now < fim, "o controle não chegou ao estado esperado");
-                    Thread.Sleep(50);
+                    Application.DoEvents();
+                    Thread.Sleep(20);
                 }
             }
 
@@ -81,7 +74,7 @@ namespace Sollelin.Tests
 
             public void Dispose()
             {
-                Na(() => Application.ExitThread());
+                form.Dispose();
                 Servidor.Parar();
             }
         }
