@@ -134,7 +134,7 @@ namespace Servidor
             movimentacoes.Add(m);
             foreach (var k in molhos)
             {
-                k["retirada"] = retirada;
+                k["retirada"] = k["status"] = retirada;
                 k["nome"] = retirada ? m["nome"] : "";
                 k["data"] = m["data"];
                 k["id_historico"] = m["id"];
