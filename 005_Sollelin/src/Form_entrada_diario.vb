@@ -1,6 +1,3 @@
-Imports System.IO
-Imports System.Net
-Imports System.Text
 Imports Newtonsoft.Json
 Imports Newtonsoft.Json.Linq
 
@@ -35,27 +32,12 @@ Public Class Form_entrada_diario
     End Sub
 
     Public Async Function salvar() As Task(Of Modelos.resposta)
-        Try
-            Dim entrada As New JObject From {
-                {"titulo", txt_titulo.Text.Trim},
-                {"entrada", txt_entrada.Text.Trim},
-                {"usuario", tortaren.UserConfig.nome},
-                {"id_usuario", tortaren.UserConfig.id}}
-            Dim byteArray As Byte() = Encoding.UTF8.GetBytes(entrada.ToString(Formatting.None))
-            Dim httpRequest_ As WebRequest = WebRequest.Create("http://" + host_servidor + "/api/v3/cliente/" & id_cliente & "/diario/")
-            httpRequest_.Method = "POST"
-            httpRequest_.ContentLength = byteArray.Length
-            httpRequest_.ContentType = "application/json"
-            httpRequest_.Headers("Authorization") = "Basic " + Convert.ToBase64String(Encoding.Default.GetBytes("API_USER:API_PASSWORD"))
-            Using dataStream As Stream = Await httpRequest_.GetRequestStreamAsync()
-                dataStream.Write(byteArray, 0, byteArray.Length)
-            End Using
-            Using _response As WebResponse = Await httpRequest_.GetResponseAsync(), reader As New StreamReader(_response.GetResponseStream)
-                Return JsonConvert.DeserializeObject(Of Modelos.resposta)(Await reader.ReadToEndAsync())
-            End Using
-        Catch ex As Exception
-            Return New Modelos.resposta With {.codigo = 501, .mensagem = ex.Message}
-        End Try
+        Dim entrada As New JObject From {
+            {"titulo", txt_titulo.Text.Trim},
+            {"entrada", txt_entrada.Text.Trim},
+            {"usuario", tortaren.UserConfig.nome},
+            {"id_usuario", tortaren.UserConfig.id}}
+        Return Await MDI.AcaoServidor("POST", "/api/v3/cliente/" & id_cliente & "/diario/", entrada.ToString(Formatting.None))
     End Function
 
     Private Sub bt_cancela_Click(sender As Object, e As EventArgs) Handles bt_cancela.Click

@@ -1,6 +1,3 @@
-Imports System.IO
-Imports System.Net
-Imports System.Text
 Imports Newtonsoft.Json
 Imports Newtonsoft.Json.Linq
 
@@ -40,22 +37,7 @@ Public Class Form_viajando
             {"id_usuario", tortaren.UserConfig.id},
             {"observacao", TextBox_observacao.Text},
             {"host", Environment.MachineName}}
-        Try
-            Dim byteArray As Byte() = Encoding.UTF8.GetBytes(corpo.ToString(Formatting.None))
-            Dim httpRequest_ As WebRequest = WebRequest.Create("http://" + host_servidor + "/api/v3/cliente/" & id_cliente & "/viagem/")
-            httpRequest_.Method = "PUT"
-            httpRequest_.ContentLength = byteArray.Length
-            httpRequest_.ContentType = "application/json"
-            httpRequest_.Headers("Authorization") = "Basic " + Convert.ToBase64String(Encoding.Default.GetBytes("API_USER:API_PASSWORD"))
-            Using dataStream As Stream = Await httpRequest_.GetRequestStreamAsync()
-                dataStream.Write(byteArray, 0, byteArray.Length)
-            End Using
-            Using _response As WebResponse = Await httpRequest_.GetResponseAsync(), reader As New StreamReader(_response.GetResponseStream)
-                Return JsonConvert.DeserializeObject(Of Modelos.resposta)(Await reader.ReadToEndAsync())
-            End Using
-        Catch ex As Exception
-            Return New Modelos.resposta With {.codigo = 501, .mensagem = ex.Message}
-        End Try
+        Return Await MDI.AcaoServidor("PUT", "/api/v3/cliente/" & id_cliente & "/viagem/", corpo.ToString(Formatting.None))
     End Function
 
     Private Async Sub bt_confirma_Click(sender As Object, e As EventArgs) Handles bt_confirma.Click

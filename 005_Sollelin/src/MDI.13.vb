@@ -24,7 +24,7 @@ Partial Public Class MDI
     ''' <summary>
     ''' Envia um pedido à API do servidor e devolve o corpo da resposta.
     ''' </summary>
-    Private Async Function RequisicaoApi(metodo As String, rota As String, corpo As String) As Task(Of String)
+    Private Shared Async Function RequisicaoApi(metodo As String, rota As String, corpo As String) As Task(Of String)
         Dim request As WebRequest = WebRequest.Create("http://" & tortaren.host_servidor & rota)
         request.Method = metodo
         request.ContentType = "application/json"
@@ -41,7 +41,7 @@ Partial Public Class MDI
         End Using
     End Function
 
-    Private Async Function AcaoServidor(metodo As String, rota As String, corpo As String) As Task(Of Modelos.resposta)
+    Friend Shared Async Function AcaoServidor(metodo As String, rota As String, corpo As String) As Task(Of Modelos.resposta)
         Try
             Return JsonConvert.DeserializeObject(Of Modelos.resposta)(Await RequisicaoApi(metodo, rota, corpo))
         Catch ex As Exception
