@@ -15,11 +15,7 @@ Partial Public Class MDI
     ''' GET de uma rota da API do servidor; uma falha na requisição lança a exceção para quem chamou.
     ''' </summary>
     Private Function ConsultaApi(rota As String) As String
-        Dim request As HttpWebRequest = DirectCast(WebRequest.Create(New Uri("http://" & tortaren.host_servidor & rota)), HttpWebRequest)
-        request.Method = "GET"
-        request.ContentType = "Application/json"
-        request.Headers("Authorization") = "Basic " & Convert.ToBase64String(Encoding.Default.GetBytes("API_USER:API_PASSWORD"))
-        Using response As WebResponse = request.GetResponse(), reader As New StreamReader(response.GetResponseStream())
+        Using response As WebResponse = NovaRequisicao("GET", rota).GetResponse(), reader As New StreamReader(response.GetResponseStream())
             Return reader.ReadToEnd()
         End Using
     End Function

@@ -22,13 +22,21 @@ Partial Public Class MDI
 
 #Region "Rotas do servidor"
     ''' <summary>
-    ''' Envia um pedido à API do servidor e devolve o corpo da resposta.
+    ''' Um pedido à API do servidor, com a autenticação de todas as rotas.
     ''' </summary>
-    Private Shared Async Function RequisicaoApi(metodo As String, rota As String, corpo As String) As Task(Of String)
+    Private Shared Function NovaRequisicao(metodo As String, rota As String) As WebRequest
         Dim request As WebRequest = WebRequest.Create("http://" & tortaren.host_servidor & rota)
         request.Method = metodo
         request.ContentType = "application/json"
         request.Headers("Authorization") = "Basic " & Convert.ToBase64String(Encoding.Default.GetBytes("API_USER:API_PASSWORD"))
+        Return request
+    End Function
+
+    ''' <summary>
+    ''' Envia um pedido à API do servidor e devolve o corpo da resposta.
+    ''' </summary>
+    Private Shared Async Function RequisicaoApi(metodo As String, rota As String, corpo As String) As Task(Of String)
+        Dim request As WebRequest = NovaRequisicao(metodo, rota)
         If corpo IsNot Nothing Then
             Dim dados As Byte() = Encoding.UTF8.GetBytes(corpo)
             request.ContentLength = dados.Length
