@@ -9,15 +9,15 @@ Partial Public Class ControlPaineisAlarme
     Private Sub TreeView_areas_NodeMouseDoubleClick(sender As Object, e As TreeNodeMouseClickEventArgs) Handles TreeView_areas.NodeMouseDoubleClick
         Try
 
-            ' Zone nodes sit two levels below the panel node, so Parent.Parent.Tag below must hold
-            ' the panel. Any exception in this block, including a Tag of the wrong type, is logged
-            ' by the outer Catch instead of propagating.
+            ' An alarm zone's Tag is its Zona_ (the zone menus read it), a fire-panel zone's Tag is
+            ' its _parametro_zona. Any exception in this block, including a Tag of the wrong type, is
+            ' logged by the outer Catch instead of propagating.
             If e.Node.Level > 0 Then  '// secão, (area,particoes), partição =1
                 ' //setor, (nó zonas), zona=2
                 Dim tag_item = e.Node.Tag
+                If TypeOf tag_item Is Modelos._Cliente_novo.Zona_ Then tag_item = ParametroZona(tag_item)
 
                 Dim zona As _parametro_zona = tag_item
-                Dim painel As Modelos._Cliente_novo.Paineis_Alarme = e.Node.Parent.Parent.Tag
 
                 If e.Button = MouseButtons.Left Then
                     ' A camera opens only on a left double-click when the zone is flagged with a

@@ -154,14 +154,6 @@ Partial Public Class ControlPaineisAlarme
             Dim img_codigo = converte_codigo_imagem_zona(Area_status, zona.silencioso, zona.temporizado, zona.panico, zona.ronda, zona.status_alarme, zona.status_zona)
             Dim legenda = converte_legenda_zona(Area_status, zona.status_alarme, zona.status_zona)
 
-            Dim _parametros As New _parametro_zona With {
-                .id = zona.id,
-                .zona = zona.zona
-                }
-            If DadosCliente.cftv Then _parametros.camera = zona.camera
-            _parametros._camera = zona._camera_associada
-            _parametros.anulavel = zona.permite_anular
-
             ' cria o treenode ou pega o existente
             Dim random = TreeView_areas.Nodes.Find("zona_" & zona.id, True)
             Dim TN_zona As TreeNode
@@ -237,6 +229,21 @@ Partial Public Class ControlPaineisAlarme
         End Try
     End Function
 
+
+    ''' <summary>
+    ''' The options of an alarm zone (its camera only for clients with CFTV), read by the zone's
+    ''' double-click.
+    ''' </summary>
+    Private Function ParametroZona(zona As Modelos._Cliente_novo.Zona_) As _parametro_zona
+        Dim _parametros As New _parametro_zona With {
+            .id = zona.id,
+            .zona = zona.zona
+            }
+        If DadosCliente.cftv Then _parametros.camera = zona.camera
+        _parametros._camera = zona._camera_associada
+        _parametros.anulavel = zona.permite_anular
+        Return _parametros
+    End Function
 
     ''' <summary>
     ''' Unlike AddZonaAlarme, this always creates a new "acionador_" node and never reuses an

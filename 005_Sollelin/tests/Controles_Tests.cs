@@ -264,6 +264,27 @@ namespace Sollelin.Tests
         }
 
         [Fact]
+        public void Duplo_clique_na_zona_com_camera_abre_a_camera_no_painel_de_alarme_e_no_de_incendio()
+        {
+            foreach (var incendio in new[] { false, true })
+            {
+                var dados = j.Servidor.Colecao("clientes").First(c => (int)c["cadastro"]["ID"] == 1).ToObject<_Cliente_novo.Dados_>();
+                if (incendio) { dados.paineis_alarme[0].tipo_mod_ip = 2; dados.paineis_alarme[0].jfl_modelo = "85"; }
+                var paineis = j.Mostrar(() => new ControlPaineisAlarme { DadosCliente = dados.cadastro, paineis_alarme = dados.paineis_alarme });
+                var cameras = new List<string>();
+                paineis._Inicia_popup_RMTP += camera => cameras.Add(camera.id);
+                var carregado = paineis.CarregarAsync(); // the fire panel's outputs are built on a worker
+                j.Esperar(() => carregado.IsCompleted);
+                Assert.True(carregado.Result);
+                var arvore = Filho<TreeView>(paineis, "TreeView_areas");
+                var zona = arvore.Nodes.Find((incendio ? "acionador_" : "zona_") + 1, true)[0];
+                typeof(TreeView).GetMethod("OnNodeMouseDoubleClick", BindingFlags.NonPublic | BindingFlags.Instance)
+                    .Invoke(arvore, new object[] { new TreeNodeMouseClickEventArgs(zona, MouseButtons.Left, 2, 0, 0) });
+                Assert.Equal(new[] { "101" }, cameras);
+            }
+        }
+
+        [Fact]
         public void Morador_busca_o_morador_e_avanca_com_o_contato()
         {
             var ocorrencia = j.Tabela("ocorrencias", o => (int)o["id_cliente"] == 1).Rows[0];
