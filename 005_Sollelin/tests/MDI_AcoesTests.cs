@@ -99,6 +99,15 @@ namespace Sollelin.Tests
                 Chamar(mdi, "enviar_comando_tcp", "ARM,1,NRM,1234;1;REPOSTA");
                 Esperar(() => Log(mdi).StartsWith("Painel:"));
                 Assert.Equal(1, (int)servidor.Painel["Areas"].First(a => (int)a["area"] == 1)["status"]);
+
+                // The electric fence (area id 4 of panel 2): the station reads 2 as armed, 1 as disarmed.
+                var cerca = servidor.Servidor.Dados["clientes"][1]["paineis_alarme"][0];
+                Chamar(mdi, "enviar_comando_tcp", "ARM,4,NRM, 1234;2;REPOSTA");
+                Esperar(() => Log(mdi) == "Painel: Armado: Cerca elétrica");
+                Assert.Equal(2, (int)cerca["cerca_status"]);
+                Chamar(mdi, "enviar_comando_tcp", "DSM,4,N, 1234;2;REPOSTA");
+                Esperar(() => Log(mdi) == "Painel: Desarmado: Cerca elétrica");
+                Assert.Equal(1, (int)cerca["cerca_status"]);
             }
         }
 

@@ -92,7 +92,7 @@ namespace Servidor
                         if (!armar) a["alarme"] = false;
                         a["ultimo_acesso"] = Agora();
                         a["ultimo_usuario_nome"] = NomeUsuario(idUsuario);
-                        if ((int?)a["area"] == 99) painel["cerca_status"] = armar ? 1 : 0;
+                        if ((int?)a["area"] == 99) painel["cerca_status"] = armar ? 2 : 1; // the station reads 0 = power failure, 1 = disarmed, 2 = armed
                     }
                     resposta = (armar ? "Armado: " : "Desarmado: ") + string.Join(", ", alvo.Select(a => (string)a["descricao"]));
                     return true;
