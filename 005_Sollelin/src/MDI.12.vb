@@ -787,10 +787,13 @@ Partial Public Class MDI
 
     ''' <summary>
     ''' dados traz uma linha por intervalo de 10 minutos (0 a 143) com seu status; os que não vêm
-    ''' ficam com 2 (vazio).
+    ''' ficam com 2 (vazio). O rótulo passa a nomear a área, achada no painel que o clique na árvore
+    ''' acabou de selecionar (na abertura do cliente, CarregaPaineisCliente já o preencheu).
     ''' </summary>
     Public Async Sub CarregaAgenda(id_cliente As Integer, area As Integer, dia As Integer)
         Try
+            Dim area_agenda = painel_selecionado?.Areas?.FirstOrDefault(Function(a) a.id_cliente = id_cliente And a.area = area)
+            If area_agenda IsNot Nothing Then lbl_cliente_area_agenda.Text = area_agenda.descricao
             Dim json As String = Await Task.Run(Function() ConsultaApi("/api/v3/monitoramento/agenda/" & id_cliente & "/" & area & "/" & dia))
             Dim r As _Agenda = JsonConvert.DeserializeObject(Of _Agenda)(json)
             If r.codigo <> 200 Then Throw New Exception(r.mensagem)
