@@ -29,6 +29,7 @@ Partial Class Form_registro_ocorrencia
         Me.PictureBox1 = New System.Windows.Forms.PictureBox()
         Me.Panel_etapas = New System.Windows.Forms.Panel()
         Me.ListBox_log = New System.Windows.Forms.ListBox()
+        Me.bt_concluir = New System.Windows.Forms.Button()
         Me.Panel_cabecalho.SuspendLayout()
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
@@ -92,17 +93,28 @@ Partial Class Form_registro_ocorrencia
         '
         Me.ListBox_log.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.ListBox_log.FormattingEnabled = True
-        Me.ListBox_log.Location = New System.Drawing.Point(0, 372)
+        Me.ListBox_log.Location = New System.Drawing.Point(0, 400)
         Me.ListBox_log.Name = "ListBox_log"
         Me.ListBox_log.Size = New System.Drawing.Size(780, 82)
         Me.ListBox_log.TabIndex = 2
+        '
+        'bt_concluir
+        '
+        Me.bt_concluir.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.bt_concluir.Enabled = False
+        Me.bt_concluir.Location = New System.Drawing.Point(0, 372)
+        Me.bt_concluir.Name = "bt_concluir"
+        Me.bt_concluir.Size = New System.Drawing.Size(780, 28)
+        Me.bt_concluir.TabIndex = 3
+        Me.bt_concluir.Text = "Concluir Ocorrência"
         '
         'Form_registro_ocorrencia
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(780, 454)
+        Me.ClientSize = New System.Drawing.Size(780, 482)
         Me.Controls.Add(Me.Panel_etapas)
+        Me.Controls.Add(Me.bt_concluir)
         Me.Controls.Add(Me.ListBox_log)
         Me.Controls.Add(Me.Panel_cabecalho)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
@@ -126,4 +138,5 @@ Partial Class Form_registro_ocorrencia
     Friend WithEvents PictureBox1 As PictureBox
     Friend WithEvents Panel_etapas As Panel
     Friend WithEvents ListBox_log As ListBox
+    Friend WithEvents bt_concluir As Button
 End Class

@@ -153,6 +153,9 @@ Public Class Form_registro_ocorrencia
                 etapa.Dock = DockStyle.Fill
                 Panel_etapas.Controls.Add(etapa)
             End If
+            For Each ck As CheckBox In etapa.Controls.Find("ck_concluida", True)
+                AddHandler ck.CheckedChanged, AddressOf AtualizaConcluir
+            Next
         End If
 
         If avancando And tela >= 6 Then
@@ -165,6 +168,24 @@ Public Class Form_registro_ocorrencia
         Next
         If portaria IsNot Nothing Then portaria.Visible = tela = 6
         tela_atual = tela
+        AtualizaConcluir()
+    End Sub
+
+    ''' <summary>
+    ''' Marcar a etapa visível como concluída desliga o Avançar dela e liga bt_concluir.
+    ''' </summary>
+    Private Sub AtualizaConcluir()
+        Dim ck = etapas(tela_atual).Controls.Find("ck_concluida", True)
+        bt_concluir.Enabled = ck.Length > 0 AndAlso CType(ck(0), CheckBox).Checked
+    End Sub
+
+    ''' <summary>
+    ''' O salvar() da etapa grava status 12 e concluida 1 na linha; o da janela a envia.
+    ''' </summary>
+    Private Sub bt_concluir_Click(sender As Object, e As EventArgs) Handles bt_concluir.Click
+        Dim passo As Object = etapas(tela_atual)
+        passo.salvar()
+        salvar()
     End Sub
 
     ''' <summary>

@@ -111,6 +111,28 @@ namespace Sollelin.Tests
         }
 
         [Fact]
+        public void Concluida_no_comentario_do_operador_salva_a_ocorrencia_concluida()
+        {
+            using (var mdi = new MDI())
+            {
+                var f = AbreRegistro(103, mdi);
+                Achar<RadioButton>(Etapa(f), "radio_contato_cliente").Checked = true;
+                Avancar(f);
+                var concluir = Achar<Button>(f, "bt_concluir");
+                Assert.False(concluir.Enabled);
+                Achar<CheckBox>(Etapa(f), "ck_concluida").Checked = true;
+                Assert.False(Achar<Button>(Etapa(f), "Button_avancar").Enabled);
+                concluir.PerformClick();
+
+                Esperar(() => f.IsDisposed);
+                Assert.Equal(DialogResult.OK, f.DialogResult);
+                Assert.Equal(12, f._oc.status);
+                var oc = servidor.Item("ocorrencias", 103);
+                Assert.Equal(new[] { 12, 1 }, new[] { (int)oc["status"], (int)oc["concluida"] });
+            }
+        }
+
+        [Fact]
         public void VTR_passa_pelo_fiscal_voltar_retorna_ao_inicio_e_falsa_marca_a_ocorrencia()
         {
             var f = AbreRegistro(102);
