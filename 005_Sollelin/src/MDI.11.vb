@@ -169,6 +169,11 @@ Partial Public Class MDI
             End If
 
 
+        Catch ex As WebException When ex.Response Is Nothing
+            ' No answer from the server (refused, unreachable, timed out): the lost-connection
+            ' screen hides this window until Reconectar.
+            Invoke(New log_sistema(AddressOf Log_atividades_conexao), "Consulta Status Servidor:" & Environment.NewLine & "ERRO:" & ex.Message)
+            Return New _ServidorStatus
         Catch ex As Exception
             ' The error is logged on the form's thread before the default status is returned.
             Invoke(New log_sistema(AddressOf Log_atividades), "Consulta Status Servidor:" & Environment.NewLine & "ERRO:" & ex.Message)

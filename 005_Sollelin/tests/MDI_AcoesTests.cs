@@ -127,6 +127,38 @@ namespace Sollelin.Tests
         }
 
         [Fact]
+        public void Servidor_sem_resposta_mostra_a_conexao_perdida_e_reconectar_volta_a_janela()
+        {
+            var livre = new TcpListener(IPAddress.Loopback, 0);
+            livre.Start();
+            var fechada = "127.0.0.1:" + ((IPEndPoint)livre.LocalEndpoint).Port;
+            livre.Stop();
+            tortaren.Configuracoes = servidor.Servidor.Colecao("configuracoes").ToObject<System.Data.DataTable>().Rows[0];
+            using (var mdi = NovaMDI())
+            {
+                mdi.Show();
+                var timer = Membro<System.Windows.Forms.Timer>(mdi, "Timer1");
+                string aviso = null;
+                bool escondida = false, parada = false;
+                NoDialogo<Form_erro_conexao>(f =>
+                {
+                    aviso = Membro<Control>(f, "lbl_mensagem").Text;
+                    escondida = !mdi.Visible;
+                    parada = !timer.Enabled;
+                    tortaren.host_servidor = servidor.Host;
+                    Membro<Button>(f, "bt_reconectar").PerformClick();
+                    return true;
+                });
+                tortaren.host_servidor = fechada;
+                Chamar(mdi, "ProcessaStatusServidor");
+                Esperar(() => aviso != null);
+                Assert.StartsWith("Consulta Status Servidor:", aviso);
+                Assert.True(escondida && parada);
+                Assert.True(mdi.Visible && timer.Enabled);
+            }
+        }
+
+        [Fact]
         public void Enviar_VTR_muda_o_estado_da_ocorrencia()
         {
             NoDialogo<Form_equipe_vtr>(f =>
