@@ -492,7 +492,7 @@ Partial Public Class MDI
         CarregaUsuariosCliente(UsuariosCliente)
         CarregaHistoricoNotas(dados.notas)
         If dados.notas IsNot Nothing Then
-            Dim nota As Nota = dados.notas.FirstOrDefault(Function(n) n.mostra_na_tela Or n.viagem)
+            Dim nota As Nota = dados.notas.FirstOrDefault(Function(n) n.mostra_na_tela)
             If nota IsNot Nothing Then mostra_popup_fundo(nota.viagem, nota.titulo, nota.mensagem, nota.nome_contato, nota.avisa)
         End If
 
