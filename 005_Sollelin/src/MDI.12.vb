@@ -496,6 +496,9 @@ Partial Public Class MDI
             If nota IsNot Nothing Then mostra_popup_fundo(nota.viagem, nota.titulo, nota.mensagem, nota.nome_contato, nota.avisa)
         End If
 
+        Web_fotos.Navigate(tortaren.host_servidor_http & "/in/monitoramento/fotos_cliente.aspx?id=" & c.ID)
+        Web_Plantas.Navigate(tortaren.host_servidor_http & "/in/monitoramento/plantas_cliente.aspx?id=" & c.ID)
+
         CriaAbaTelefonesCliente(c.ID, If(dados.Telefones, New List(Of Telefone)))
         CarregaChaveiros(c.ID, If(dados.chaveiros, New List(Of chaveiro)))
         If c.key_id_ativo Then CarregaKEYID(c.ID, c.key_id_usuario, c.key_id_senha)

@@ -335,8 +335,21 @@ namespace Servidor
         object PaginaFotosOcorrencia(Pedido p)
         {
             int.TryParse(p.Query["id"], out var id);
-            return Pagina("Fotos da ocorrência " + id, Lista(Colecao("fotos_ocorrencias").Where(f => (int?)f["id_ocorrencia"] == id)
-                .Select(f => "<a href=\"#" + H(f["id"]) + "\"><img src=\"/imagens/fotos/ocorrencias/" + H(f["id"]) + ".jpg\" alt=\"" + H(f["descricao"]) + "\"></a>")));
+            return Pagina("Fotos da ocorrência " + id, ListaFotos(Colecao("fotos_ocorrencias").Where(f => (int?)f["id_ocorrencia"] == id), "fotos/ocorrencias"));
+        }
+
+        /// <summary>Each photo links to its page with #&lt;id&gt; and shows /imagens/&lt;pasta&gt;/&lt;id&gt;.jpg.</summary>
+        static string ListaFotos(System.Collections.Generic.IEnumerable<JToken> fotos, string pasta) =>
+            Lista(fotos.Select(f => "<a href=\"#" + H(f["id"]) + "\"><img src=\"/imagens/" + pasta + "/" + H(f["id"]) + ".jpg\" alt=\"" + H(f["descricao"]) + "\"></a>"));
+
+        /// <summary>The client's photos or plans (its "fotos" / "plantas"); each links to the same page with #&lt;id&gt;.</summary>
+        [Rota("GET", "/in/monitoramento/fotos_cliente.aspx")]
+        [Rota("GET", "/in/monitoramento/plantas_cliente.aspx")]
+        object PaginaFotosCliente(Pedido p)
+        {
+            int.TryParse(p.Query["id"], out var id);
+            var pasta = p.Caminho.Contains("plantas") ? "plantas" : "fotos";
+            return Pagina((pasta == "fotos" ? "Fotos" : "Plantas") + " do cliente " + id, ListaFotos(Cliente(id)?[pasta] as JArray ?? new JArray(), pasta + "/clientes"));
         }
 
         [Rota("GET", "/in/monitoramento/mapa_tatico/index.html")]
