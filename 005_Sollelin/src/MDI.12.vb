@@ -259,8 +259,9 @@ Partial Public Class MDI
 
     ''' <summary>
     ''' Refaz os filhos de cada grupo (Tag = a ocorrência). Marca em ocorrencia_mudou as ocorrências
-    ''' novas ou com outro status e em ocorrencia_alerta as que estão em alerta, para os sons. A
-    ''' seleção volta para o nó da mesma ocorrência na árvore nova.
+    ''' novas ou com outro status e em ocorrencia_alerta as que estão em alerta; uma ocorrência que
+    ''' não estava na fila toca o som do seu tipo. A seleção volta para o nó da mesma ocorrência na
+    ''' árvore nova. A fila com que a janela abre não soa: só depois dela Libera_som fica ligado.
     ''' </summary>
     Private Sub AdicionaOcorrencias(dados As List(Of _ocorrencias.ocorrencia))
         Dim status_anterior As New Dictionary(Of Integer, Integer)
@@ -281,6 +282,7 @@ Partial Public Class MDI
             If grupo Is Nothing Then Continue For
 
             ocorrencia_mudou(oc.id) = Not status_anterior.ContainsKey(oc.id) OrElse status_anterior(oc.id) <> oc.status
+            If Not status_anterior.ContainsKey(oc.id) Then tocar_som_ocorrencia(sons_ocorrencias(oc.tipo))
             ocorrencia_alerta(oc.id) = oc.alerta
 
             Dim status As Status_Ocorrencias = _ParametrosOcorrencias.status.FirstOrDefault(Function(s) s.id = oc.status)
@@ -311,6 +313,21 @@ Partial Public Class MDI
             End If
         End If
         TreeView_ocorrencias.EndUpdate()
+        Libera_som = True
+    End Sub
+
+    ''' <summary>
+    ''' O som som_N dos recursos, em segundo plano pelo My.Computer.Audio (que o bt_mute para), com as
+    ''' regras de tocar_som: nada com a estação muda ou com estacao_sons do usuário diferente de 1.
+    ''' </summary>
+    Private Sub tocar_som_ocorrencia(som As Integer)
+        If estacao_muda = False And Libera_som = True And tortaren.UserConfig.estacao_sons = 1 Then
+            Try
+                My.Computer.Audio.Play(My.Resources.ResourceManager.GetStream("som_" & som), AudioPlayMode.Background)
+            Catch ex As Exception
+                tortaren.log_local("Som da ocorrência som_" & som & ": " & ex.Message)
+            End Try
+        End If
     End Sub
 
     ''' <summary>
