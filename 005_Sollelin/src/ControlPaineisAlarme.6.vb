@@ -197,7 +197,7 @@ Partial Public Class ControlPaineisAlarme
 
                                 Else
 
-                                    _areas_painel.Nodes.Add(Await AddCercaEletrica(_area.id, _painel.id, "Eletrificador [Cerca Elétrica]", ImagemList, "Eletrificador", _cerca, _painel.ativacao_remota, _painel.senha_master))
+                                    _areas_painel.Nodes.Add(Await AddCercaEletrica(_area, _painel.id, "Eletrificador [Cerca Elétrica]", ImagemList, "Eletrificador", _cerca, _painel.ativacao_remota, _painel.senha_master))
 
                                 End If
 
@@ -215,7 +215,7 @@ Partial Public Class ControlPaineisAlarme
 
                                 Else
 
-                                    _areas_painel.Nodes.Add(Await AddCercaEletricaOFF(_area.id, "Eletrificador [Ñ Programado]", ImagemList, "Eletrificador Desabilitado ou não progromado no painel de alarme!", False))
+                                    _areas_painel.Nodes.Add(Await AddCercaEletricaOFF(_area, "Eletrificador [Ñ Programado]", ImagemList, "Eletrificador Desabilitado ou não progromado no painel de alarme!", False))
 
                                 End If
 

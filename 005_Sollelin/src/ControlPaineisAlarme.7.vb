@@ -286,15 +286,17 @@ Partial Public Class ControlPaineisAlarme
     End Function
 
     ''' <summary>
-    ''' This always creates a new node, and its Tag is the plain integer id, not a model object.
+    ''' This always creates a new node, and its Tag is the fence's area model, as the update in
+    ''' CarregaAreasCliente_Alarme sets it.
     ''' </summary>
-    Private Async Function AddCercaEletrica(ByVal id As Integer,
+    Private Async Function AddCercaEletrica(ByVal Area As Modelos._Cliente_novo.Area_,
                                id_painel As Integer, ByVal nome As String,
                                ByVal imagem As Integer, legenda As String, _status As Boolean, ativacao_remota As Boolean, senha_master As String) As Task(Of TreeNode)
+        Dim id As Integer = Area.id
         Dim CerCa_node = New TreeNode With {
             .Name = "area_" & id,
             .Text = nome,
-            .Tag = id,
+            .Tag = Area,
             .ImageIndex = imagem,
             .SelectedImageIndex = imagem,
             .ToolTipText = legenda

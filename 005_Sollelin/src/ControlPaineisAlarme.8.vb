@@ -11,17 +11,17 @@ Partial Public Class ControlPaineisAlarme
 
 #Region "AreasClientes"
     '' ***** carregar tags
-    Private Async Function AddCercaEletricaOFF(id As Integer, nome As String, imagem As Integer, legenda As String, _status As Boolean) As Task(Of TreeNode)
+    Private Async Function AddCercaEletricaOFF(Area As Modelos._Cliente_novo.Area_, nome As String, imagem As Integer, legenda As String, _status As Boolean) As Task(Of TreeNode)
 
         ''Cria áreas
         Dim result As New TreeNode
 
-        ' The node is named "area_" plus the id and carries the id in Tag for later lookup.
+        ' The node is named "area_" plus the area id and carries the area model in Tag.
         With result
 
-            .Name = "area_" & id
+            .Name = "area_" & Area.id
             .Text = nome
-            .Tag = id
+            .Tag = Area
             .ImageIndex = imagem
 
             .SelectedImageIndex = imagem

@@ -108,6 +108,19 @@ namespace Sollelin.Tests
                 Chamar(mdi, "enviar_comando_tcp", "DSM,4,N, 1234;2;REPOSTA");
                 Esperar(() => Log(mdi) == "Painel: Desarmado: Cerca elétrica");
                 Assert.Equal(1, (int)cerca["cerca_status"]);
+
+                // A left click on the fence node selects its panel and loads the fence area's agenda
+                // (the client's loads end before the window is disposed, each agenda with its drawing).
+                mdi.CarregaCliente(2);
+                var agenda = Membro<Label>(mdi, "lbl_cliente_area_agenda");
+                var desenho = Membro<PictureBox>(Membro<object>(mdi, "AgendaControl1"), "Pic_agenda");
+                Esperar(() => agenda.Text == "Áreas comuns" && desenho.Image != null && Membro<object>(mdi, "DiarioCliente") != null);
+                var anterior = desenho.Image;
+                var arvore = (TreeView)mdi.Controls.Find("TreeView_areas", true)[0];
+                typeof(TreeView).GetMethod("OnNodeMouseClick", Membros)
+                    .Invoke(arvore, new object[] { new TreeNodeMouseClickEventArgs(arvore.Nodes.Find("area_4", true)[0], MouseButtons.Left, 1, 0, 0) });
+                Assert.Equal("Cerca elétrica", agenda.Text);
+                Esperar(() => desenho.Image != anterior);
             }
         }
 
