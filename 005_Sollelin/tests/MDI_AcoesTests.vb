@@ -54,6 +54,8 @@ Public Class MDI_AcoesTests
         tortaren.host_servidor = servidor.Host
         tortaren.host_servidor_http = "http://" & servidor.Host
         tortaren.UserConfig = New SessaoLogin.perfil_Usuario_ With {.id = 1, .nome = "Ana Operadora", .telefonia_numero_ramal = "201"}
+        ' The screens that login leaves: a client's image tab builds its layout menus from them.
+        tortaren.imagens_telas = servidor.Servidor.Colecao("imagens_telas").ToObject(Of System.Collections.Generic.List(Of Modelos._v3.imagens_hls_tela))()
         SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
     End Sub
 
