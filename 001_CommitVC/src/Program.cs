@@ -40,8 +40,8 @@ namespace CommitVC
             pStartInfo.ErrorDialog = true;
             pStartInfo.UseShellExecute = true;
 
-            // Start failures are caught and printed here rather than rethrown, so Main still exits
-            // with code 0 right after.
+            // Start failures are printed here and rethrown, so Main reports them and waits for a key
+            // instead of exiting.
             try
             {
                 p = System.Diagnostics.Process.Start(pStartInfo);
@@ -49,6 +49,7 @@ namespace CommitVC
             catch (Exception e)
             {
                 Console.WriteLine(e.Message);
+                throw;
             }
             finally
             {

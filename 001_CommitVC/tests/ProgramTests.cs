@@ -57,8 +57,8 @@ namespace CommitVC.Tests
             var (codigo, saida) = Rodar();
             Assert.Equal(0, codigo);
             var linhas = saida.Trim().Split('\n');
-            Assert.Equal(2, linhas.Length);
-            Assert.NotEmpty(linhas[1].Trim());
+            Assert.Contains("Caminho: ", saida);
+            Assert.Equal("Pressione uma tecla para sair...", linhas[linhas.Length - 1].Trim());
         }
     }
 }
