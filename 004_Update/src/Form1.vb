@@ -33,6 +33,7 @@ Public Class Form1
 
             Dim responseReader As New System.IO.StreamReader(httpResponse.GetResponseStream())
             Dim rawresp As String = responseReader.ReadToEnd()
+            responseReader.Close()
 
 
             saida = JsonConvert.DeserializeObject(Of List(Of _atualizacoes))(rawresp).Item(0)
@@ -47,6 +48,8 @@ Public Class Form1
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Information, "ERRO")
 
+        Finally
+            If httpResponse IsNot Nothing Then httpResponse.Close()
         End Try
 
     End Sub
@@ -168,7 +171,9 @@ Public Class Form1
 
         'fileStream
         'used to save locally
-        Dim fs As New FileStream(whereToSave, FileMode.Create)
+        Dim fs As FileStream = Nothing
+        Try
+            fs = New FileStream(whereToSave, FileMode.Create)
 
         'how many bytes have been downloaded
         'changes as the while loops below
@@ -186,6 +191,7 @@ Public Class Form1
         'speedUpdate keeps track of how many loops 
         'and will be used to slow down the speed updating
         Dim speedUpdate As Integer = 0
+        Dim bytesJanela As Long = 0
 
 
         While True
@@ -208,7 +214,7 @@ Public Class Form1
             downloaded += bytesSize
 
             'used to send to progressbar
-            Dim percent As Short = Math.Round(downloaded / totalLength * 100)
+            Dim percent As Short = If(totalLength > 0, Math.Round(downloaded / totalLength * 100), 0)
 
             'invoke the code for changing controls text
             'with our values gathered so far
@@ -221,19 +227,28 @@ Public Class Form1
 
             'write our values
             fs.Write(buffer, 0, bytesSize)
+            bytesJanela += bytesSize
 
             'stop timer
             'we will only update the speed every 5 loops
             watch.Stop()
             speedUpdate += 1
 
-            If speedUpdate >= 5 Then
-                transRate = 20480 / (watch.ElapsedMilliseconds / 1000)
+            If speedUpdate >= 5 AndAlso watch.ElapsedMilliseconds > 0 Then
+                transRate = bytesJanela / (watch.ElapsedMilliseconds / 1000)
                 watch.Reset()
                 speedUpdate = 0
+                bytesJanela = 0
 
             End If
         End While
+        Catch ex As Exception
+            response.Close()
+            If fs IsNot Nothing Then fs.Close()
+            MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Invoke(New DownloadCompletoSafe1(AddressOf DownloadComplete), New Object() {True})
+            Exit Sub
+        End Try
 
 
         'cleanup the write to disc
