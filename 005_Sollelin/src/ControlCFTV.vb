@@ -83,7 +83,7 @@ Public Class ControlCFTV
     Public _mostrar_aba_dispositivos_imagens As Boolean
 
     ''' <summary>
-    ''' This is the last level-0 node clicked with any mouse button. The quick-access and load-all
+    ''' This is the last level-0 device node clicked with any mouse button. The quick-access and load-all
     ''' handlers read it.
     ''' </summary>
     Public _ServidorSelecionado As Modelos._Cliente_novo.Imagen
@@ -550,12 +550,12 @@ Public Class ControlCFTV
             If e.Node.Level = 0 Then
                 ' This is set for any mouse button, so the quick-access and load-all menu handlers
                 ' know which device was clicked.
+                If Not TypeOf e.Node.Tag Is Modelos._Cliente_novo.Imagen Then Return
                 _ServidorSelecionado = CType(e.Node.Tag, Modelos._Cliente_novo.Imagen)
 
-                If e.Button = MouseButtons.Left Then
+                If e.Button = MouseButtons.Left AndAlso _ServidorSelecionado.cameras.Count > 0 Then
 
-                    ' Only the first camera is opened. For a device with no cameras, First throws
-                    ' and the Catch reports it through erro.
+                    ' Only the first camera is opened. A device with no cameras opens nothing.
                     Dim _ItemDb As Modelos._Cliente_novo.Camera = _ServidorSelecionado.cameras.First
 
                     Dim _si As New Modelos.CameraItem With {
@@ -616,7 +616,7 @@ Public Class ControlCFTV
 
                 Else
 
-                    If e.Button = MouseButtons.Left Then
+                    If e.Button = MouseButtons.Left AndAlso e.Node.Tag IsNot Nothing Then
                         ' For camera children, the Tag is the CameraItem set by _AddCamera.
                         Dim _si As Modelos.CameraItem = e.Node.Tag
                         _si.qualidade = 1
@@ -925,7 +925,7 @@ Public Class ControlCFTV
                         ' node. CFTV_pronto and _cameras_ therefore see the full set.
                         _cams.Add(_ca)
 
-                        If _mostrar_aba_dispositivos_imagens = True Then
+                        If _mostrar_aba_dispositivos_imagens = True AndAlso TreeView_CFTV.Nodes.ContainsKey("cftv_servidor_" & itemDb.id) Then
                             ' This expands after each camera is added. Without the flag, the
                             ' device nodes stay collapsed.
                             TreeView_CFTV.Nodes.Item("cftv_servidor_" & itemDb.id).Expand()
@@ -941,9 +941,9 @@ Public Class ControlCFTV
                     _nodeCameraVazia.ImageIndex = 12
                     _nodeCameraVazia.SelectedImageIndex = 12
                     _nodeCameraVazia.ToolTipText = "Nenhuma câmera cadastrada!"
-                    TreeView_CFTV.Nodes.Item("cftv_servidor_" & itemDb.id).Nodes.Add(_nodeCameraVazia)
+                    If TreeView_CFTV.Nodes.ContainsKey("cftv_servidor_" & itemDb.id) Then TreeView_CFTV.Nodes.Item("cftv_servidor_" & itemDb.id).Nodes.Add(_nodeCameraVazia)
 
-                    If _mostrar_aba_dispositivos_imagens = True Then
+                    If _mostrar_aba_dispositivos_imagens = True AndAlso TreeView_CFTV.Nodes.ContainsKey("cftv_servidor_" & itemDb.id) Then
                         TreeView_CFTV.Nodes.Item("cftv_servidor_" & itemDb.id).Expand()
                     End If
                 End If
@@ -982,6 +982,7 @@ Public Class ControlCFTV
             Return True
 
         Catch ex As Exception
+            TreeView_CFTV.EndUpdate()
             RaiseEvent erro(0, "Carrega Dados CFTV", ex.Message)
 
             ' Details of the failure go only through the erro event. Callers just see False.
@@ -1011,6 +1012,7 @@ Public Class ControlCFTV
                 ' Find searches every level. A device that Carrega never loaded makes First throw,
                 ' which lands in the Catch and returns False for the whole call.
                 Dim _Nodes As TreeNode = TreeView_CFTV.Nodes.Find("cftv_servidor_" & itemDb.id, True).First
+                Dim _menuAnterior As ContextMenuStrip = _Nodes.ContextMenuStrip
 
                 ' This is the same status and monitoring mapping as in Carrega. Change both
                 ' together.
@@ -1086,6 +1088,7 @@ Public Class ControlCFTV
 
                     _Nodes.ContextMenuStrip = Await RenderMenu_IndoorStation(itemDb)
                 End If
+                If _menuAnterior IsNot Nothing AndAlso _menuAnterior IsNot _Nodes.ContextMenuStrip Then _menuAnterior.Dispose()
 
             Next
 
@@ -1096,6 +1099,7 @@ Public Class ControlCFTV
             Return True
 
         Catch ex As Exception
+            TreeView_CFTV.EndUpdate()
             RaiseEvent erro(0, "Update Dados CFTV", ex.Message)
             Return False
 
@@ -1249,16 +1253,19 @@ Public Class ControlCFTV
     End Function
     ''' <summary>
     ''' This menu is for single-camera devices and is built from the first camera only. A device
-    ''' with no cameras throws at First.
+    ''' with no cameras gets a default CameraItem.
     ''' </summary>
     Private Async Function RenderMenu_CameraIP(ByVal Servidor As Modelos._Cliente_novo.Imagen) As Task(Of ContextMenuStrip)
 
         Dim _cm_menu As New ContextMenuStrip
         _cm_menu.ImageScalingSize = New System.Drawing.Size(16, 16)
 
-        Dim _ItemDb As Modelos._Cliente_novo.Camera = Servidor.cameras.First
+        Dim _cam_ As New Modelos.CameraItem
 
-        Dim _cam_ As New Modelos.CameraItem With {
+        If Servidor.cameras.Count > 0 Then
+            Dim _ItemDb As Modelos._Cliente_novo.Camera = Servidor.cameras.First
+
+            _cam_ = New Modelos.CameraItem With {
                                         .id = _ItemDb.id,
                                         .id_dvr = Servidor.id,
                                         .id_fabricante = Servidor.fabricante,
@@ -1294,6 +1301,7 @@ Public Class ControlCFTV
                                         .PTZ = _ItemDb.PTZ,
                                         .qualidade = _ItemDb.qualidade
                                     }
+        End If
 
         ' These are the same stream entries as in _AddCamera, chosen by the device's p2p_acesso
         ' instead of the camera's p2p.
@@ -1477,8 +1485,8 @@ Public Class ControlCFTV
     End Function
 
     ''' <summary>
-    ''' This builds the node for IP cameras and tipo 9 devices. The device needs at least one
-    ''' camera, because First throws otherwise.
+    ''' This builds the node for IP cameras and tipo 9 devices. A device without cameras is
+    ''' accepted and keeps its tipo image.
     ''' </summary>
     Private Async Function Add_Servidor_CameraIP(ByVal Servidor As Modelos._Cliente_novo.Imagen) As Task(Of TreeNode)
 
@@ -1492,9 +1500,9 @@ Public Class ControlCFTV
         ElseIf Servidor.tipo = 6 Then
             _imagem_node = 13 'camera_lpr
         End If
-        Dim _ItemDb As Modelos._Cliente_novo.Camera = Servidor.cameras.First
+        Dim _ItemDb As Modelos._Cliente_novo.Camera = Servidor.cameras.FirstOrDefault
         ' A PTZ first camera switches the image to 14 (camera_speed_dome.png) for any tipo.
-        If _ItemDb.PTZ Then _imagem_node = 14
+        If _ItemDb IsNot Nothing AndAlso _ItemDb.PTZ Then _imagem_node = 14
 
         ' The monitoring suffix needs both P2P access and the monitoramento flag. Values of
         ' status_monitoramento outside 0 to 4 add nothing.
@@ -1528,7 +1536,7 @@ Public Class ControlCFTV
     End Function
 
     ''' <summary>
-    ''' Unlike RenderMenu_CameraIP, an empty camera list is accepted here. The entries then carry a
+    ''' As in RenderMenu_CameraIP, an empty camera list is accepted here. The entries then carry a
     ''' default CameraItem.
     ''' </summary>
     Private Async Function RenderMenu_Facial(ByVal Servidor As Modelos._Cliente_novo.Imagen) As Task(Of ContextMenuStrip)
