@@ -28,7 +28,9 @@ Partial Public Class ControlPaineisAlarme
             Dim x = e.Node.Text
             e.Graphics.DrawString(x, font, brush2, New Point(e.Bounds.X, e.Bounds.Y + 6))
         ElseIf e.Node.Level > 1 Then
-            _image = New Bitmap(My.Resources.cftv_camera_1)
+            Using res As Bitmap = My.Resources.cftv_camera_1
+                _image = New Bitmap(res)
+            End Using
             point = New Point(18, 5)
 
             Dim x = e.Node.Text
@@ -49,7 +51,10 @@ Partial Public Class ControlPaineisAlarme
                     End If
                 End If
             End If
+            _image.Dispose()
         End If
+        brush.Dispose()
+        brush2.Dispose()
     End Sub
 
     Private Sub TreeView_areas_NodeMouseClick(sender As Object, e As TreeNodeMouseClickEventArgs) Handles TreeView_areas.NodeMouseClick
@@ -65,9 +70,10 @@ Partial Public Class ControlPaineisAlarme
 
                     RaiseEvent _SelecionaPainel(DadosCliente.ID, painel)
                     ' DayOfWeek runs from 0 (Sunday) to 6 (Saturday), so this passes 1 to 7. A
-                    ' click on a Monday passes 2. If the panel has no areas, First throws after
-                    ' _SelecionaPainel has already been raised.
-                    RaiseEvent _CarregaAgenda(DadosCliente.ID, painel.Areas.First.area, Now.DayOfWeek + 1)
+                    ' click on a Monday passes 2. If the panel has no areas, no agenda is loaded.
+                    If painel.Areas.Any Then
+                        RaiseEvent _CarregaAgenda(DadosCliente.ID, painel.Areas.First.area, Now.DayOfWeek + 1)
+                    End If
 
                 End If
 
