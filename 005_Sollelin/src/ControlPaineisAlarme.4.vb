@@ -235,6 +235,8 @@ Partial Public Class ControlPaineisAlarme
 
     Public Async Function CarregarAsync() As Task(Of Boolean)
 
+        Dim total_nos_inicial As Integer = Me.TreeView_areas.Nodes.Count
+
         Try
 
             Me.TreeView_areas.BeginUpdate()
@@ -270,14 +272,19 @@ Partial Public Class ControlPaineisAlarme
 
             End If
 
-            Me.TreeView_areas.EndUpdate()
-
             Return True
 
         Catch ex As Exception
 
             ' Any exception while loading yields False instead of propagating.
+            While Me.TreeView_areas.Nodes.Count > total_nos_inicial
+                Me.TreeView_areas.Nodes.RemoveAt(Me.TreeView_areas.Nodes.Count - 1)
+            End While
             Return False
+
+        Finally
+
+            Me.TreeView_areas.EndUpdate()
 
         End Try
 
