@@ -30,6 +30,7 @@ Partial Public Class ControlPaineisAlarme
 
                 If _node_pgm.Length > 0 Then
                     _treenode_pgm = _node_pgm(0)
+                    _treenode_pgm.Remove()
                 Else
                     _treenode_pgm = New TreeNode
                 End If
@@ -52,7 +53,10 @@ Partial Public Class ControlPaineisAlarme
 
 
                     ' The command menu is built only when the IP connection status is 2.
-                    ' Otherwise the node keeps whatever ContextMenuStrip it already had.
+                    ' Otherwise the node is left without a ContextMenuStrip.
+                    If .ContextMenuStrip IsNot Nothing Then .ContextMenuStrip.Dispose()
+                    .ContextMenuStrip = Nothing
+
                     If _painel.status_conexao_ip = 2 Then
                         Dim Mau_pgm As New ContextMenuStrip
 
@@ -105,6 +109,8 @@ Partial Public Class ControlPaineisAlarme
                         ' remote automation are enabled.
                         If _pgm.ativo And _painel.automacao_remota Then
                             .ContextMenuStrip = Mau_pgm
+                        Else
+                            Mau_pgm.Dispose()
                         End If
 
                     End If
