@@ -159,6 +159,7 @@ Partial Public Class ControlPaineisAlarme
             Dim TN_zona As TreeNode
             If random.Length > 0 Then
                 TN_zona = random(0)
+                TN_zona.Remove()
             Else
                 TN_zona = New TreeNode
             End If
@@ -323,7 +324,7 @@ Partial Public Class ControlPaineisAlarme
             mnuAtivaDesativaEletrificador.ToolTipText = "Ativa a cerca eletrica"
             mnuAtivaDesativaEletrificador.Image = My.Resources.armado_0
         End If
-        mnuAtivaDesativaEletrificador.ToolTipText = nome
+        mnuAtivaDesativaEletrificador.ToolTipText &= " - " & nome
 
         Dim mnu_area As New ContextMenuStrip
 

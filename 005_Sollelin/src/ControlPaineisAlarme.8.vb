@@ -239,9 +239,8 @@ Partial Public Class ControlPaineisAlarme
 
     ''' <summary>
     ''' Refreshes the tree of an open tab from the new paineis_alarme: names, icons and menus. The
-    ''' builders re-add every node their Find lookups return to its parent, so the old nodes are
-    ''' taken out of the tree first and CarregarAsync builds them again; the selected node is kept
-    ''' by name.
+    ''' old nodes are taken out of the tree first and CarregarAsync builds them again; the selected
+    ''' node is kept by name.
     ''' </summary>
     Public Async Function Update_Async() As Task(Of Boolean)
         Dim selecionado As String = ""
