@@ -16,7 +16,7 @@ Public Class Control_Chaveios
 
         ' Header clicks report RowIndex -1 and select nothing.
         If e.RowIndex <> -1 Then
-            Using row As DataGridViewRow = _sender.Rows(e.RowIndex)
+            Dim row As DataGridViewRow = _sender.Rows(e.RowIndex)
                 _RowSelecionada = row
 
                 ' Column 5 is the opcoes button column, by the order the designer adds the
@@ -27,7 +27,6 @@ Public Class Control_Chaveios
                     RaiseEvent SelecionaChaveiro(Me, _chave)
                 End If
 
-            End Using
 
         End If
     End Sub
