@@ -83,15 +83,14 @@ Public Class Control_Rastreadores
     End Sub
 
     Private Sub grid_veiculos_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles grid_veiculos.CellClick
-        ' Any exception from the panel, report or map actions is caught and dropped, so a failed
-        ' click shows nothing.
+        ' Any exception from the panel, report or map actions is caught and its message shown.
         Try
 
             Dim grid = DirectCast(sender, DataGridView)
 
             ' A click on the column header row has RowIndex -1.
             If e.RowIndex = -1 Then Exit Sub
-            Using row As DataGridViewRow = grid.Rows(e.RowIndex)
+            Dim row As DataGridViewRow = grid.Rows(e.RowIndex)
 
                 ' Column indexes 20, 21 and 22 are info, log and mapa in the designer's column
                 ' order; reordering or inserting columns changes which action a click triggers.
@@ -106,8 +105,9 @@ Public Class Control_Rastreadores
                     ' Cells 16 and 17 are the hidden Latitude and Longitude columns.
                     RaiseEvent CarregaPopUpMapa(row.Cells(16).Value.ToString, row.Cells(17).Value.ToString)
                 End If
-            End Using
         Catch ex As Exception
+            If e.ColumnIndex = 20 Then Split_Rastreadores.Panel2Collapsed = True
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -126,6 +126,12 @@ Public Class Control_Rastreadores
     End Sub
 
     Private Sub CarregaPainel(id As Integer)
+        While MyPanel_itens.Controls.Count > 0
+            MyPanel_itens.Controls(0).Dispose()
+        End While
+        While FlowLayout_IO.Controls.Count > 0
+            FlowLayout_IO.Controls(0).Dispose()
+        End While
         MyPanel_itens.Controls.Clear()
         FlowLayout_IO.Controls.Clear()
 
