@@ -48,7 +48,10 @@ Public Class Control_comentario_cliente
     End Sub
 
     Private Sub TextBox1_TextChanged(sender As Object, e As EventArgs) Handles TextBox_comentario.TextChanged
-        Button_avancar.Enabled = True
+        Button_avancar.Enabled = Not ck_concluida.Checked
+        If Dados_ IsNot Nothing AndAlso Dados_("comentario_cli") = 0 Then
+            Dados_("comentario_cli") = 1
+        End If
 
     End Sub
 
