@@ -66,6 +66,8 @@ Public Class Control_comentario_operador
             ck_comentario_cliente.Enabled = False
             ck_comentario_cliente.Checked = False
             Button_avancar.Enabled = False
+        Else
+            ck_comentario_cliente.Enabled = True
         End If
     End Sub
 
