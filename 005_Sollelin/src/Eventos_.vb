@@ -87,7 +87,7 @@ Public Class Eventos_
             If e.RowIndex = -1 Then Return
 
 
-            Using RecebeRow As DataGridViewRow = Grid.Rows(e.RowIndex)
+            Dim RecebeRow As DataGridViewRow = Grid.Rows(e.RowIndex)
 
                 ' Cell indices follow the column order in the designer and in Rows.Add: 8 is the
                 ' picture icon, 11 the picture URL, 12 isEncrypt, 13 id_ocorrencia, 14 the device,
@@ -102,7 +102,6 @@ Public Class Eventos_
                     RaiseEvent CarregaMapaCoordenadas(RecebeRow.Cells(18).Value.ToString, RecebeRow.Cells(19).Value.ToString)
                 End If
 
-            End Using
 
         Catch ex As System.Exception
             ' Any failure, such as an empty cell value, is only shown to the user.
