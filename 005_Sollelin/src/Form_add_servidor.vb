@@ -1,4 +1,6 @@
 Imports System.IO
+Imports System.Security.AccessControl
+Imports System.Security.Principal
 
 Public Class Form_add_servidor
 
@@ -159,6 +161,16 @@ Public Class Form_add_servidor
         If result = MsgBoxResult.Yes Then
 
             Dim json_config As String = Newtonsoft.Json.JsonConvert.SerializeObject(Servidores)
+
+            ' The backup holds server credentials, so only the current Windows user may access it.
+            ' Windows access rules exist only on Windows (Mono does not implement them).
+            If Environment.OSVersion.Platform = PlatformID.Win32NT Then
+                Dim seguranca As New FileSecurity()
+                seguranca.SetAccessRuleProtection(True, False)
+                seguranca.AddAccessRule(New FileSystemAccessRule(WindowsIdentity.GetCurrent().User, FileSystemRights.FullControl, AccessControlType.Allow))
+                File.WriteAllText(filePath, String.Empty)
+                File.SetAccessControl(filePath, seguranca)
+            End If
 
             ' False means the previous backup file is overwritten, not appended to.
             Using writer As New StreamWriter(filePath, False)
