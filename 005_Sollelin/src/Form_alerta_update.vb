@@ -1,4 +1,6 @@
 Public Class Form_alerta_update
+    Private update_iniciado As Boolean = False
+
     Private Sub Form_alerta_update_Activated(sender As Object, e As EventArgs) Handles MyBase.Activated
         If My.Settings.tema_cores = 1 Then
             Dim NewTheme As New Tema_layout
@@ -15,7 +17,9 @@ Public Class Form_alerta_update
             ' End stops the whole program at once without raising form closing events, so the
             ' station is not used during the update.
             carrega_admin()
-            End
+            If update_iniciado Then
+                End
+            End If
         End If
 
 
@@ -51,11 +55,12 @@ Public Class Form_alerta_update
 
         Try
 
+            update_iniciado = False
             myprocess = Diagnostics.Process.Start(myprocessstartinfo)
-
+            update_iniciado = True
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "Update TORTAREN")
         Finally
 
             If Not (myprocess Is Nothing) Then
