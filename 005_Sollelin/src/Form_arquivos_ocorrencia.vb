@@ -51,9 +51,14 @@ Public Class Form_arquivos_ocorrencia
 
         Dim image As System.Drawing.Image
 
-        Dim webClient As New WebClient
         Dim mainHtml As Byte()
-        mainHtml = webClient.DownloadData(url)
+        Try
+            Using webClient As New WebClient
+                mainHtml = webClient.DownloadData(url)
+            End Using
+        Catch ex As WebException
+            Exit Sub
+        End Try
 
         image = New Bitmap(New MemoryStream(mainHtml))
 
