@@ -129,8 +129,12 @@ Public Class Form_ocorrencia_espera
             httpResponse_ = CType(httpRequest_.GetResponse(), HttpWebResponse)
 
 
-            Dim content_response_ As New StreamReader(httpResponse_.GetResponseStream)
-            Dim resposta As String = Await content_response_.ReadToEndAsync()
+            Dim resposta As String = ""
+            Using httpResponse_
+                Using content_response_ As New StreamReader(httpResponse_.GetResponseStream)
+                    resposta = Await content_response_.ReadToEndAsync()
+                End Using
+            End Using
 
 
             Return Newtonsoft.Json.JsonConvert.DeserializeObject(Of Modelos.ocorrencia_v3)(resposta)
@@ -184,11 +188,17 @@ Public Class Form_ocorrencia_espera
             Exit Sub
         End If
 
+        If Dados_Ocorrencia Is Nothing Then
+            Exit Sub
+        End If
+
         Dados_Ocorrencia.Item("status") = 8
         Dados_Ocorrencia.Item("espera") = 1
         Dados_Ocorrencia.Item("tempo_espera") = t_tempo.Value
         If ck_aguardar_desarme.Checked = True Then
             Dados_Ocorrencia.Item("espera_proximo_desarme") = 1
+        Else
+            Dados_Ocorrencia.Item("espera_proximo_desarme") = 0
         End If
 
         Dados_Ocorrencia.Item("observacao_espera") = txt_comentario.Text
@@ -196,10 +206,9 @@ Public Class Form_ocorrencia_espera
         Dados_Ocorrencia.Item("id_motivo_espera") = Combo_motivo.Text.Substring(0, 3)
 
         json_ = JsonConvert.SerializeObject(Dados_Ocorrencia.Table, Newtonsoft.Json.Formatting.Indented)
-        json_ = json_.Replace("[", "")
-        json_ = json_.Replace("]", "")
-        json_ = json_.Replace("{", "")
-        json_ = json_.Replace("}", "")
+        json_ = json_.Trim()
+        json_ = json_.Substring(1, json_.Length - 2).Trim()
+        json_ = json_.Substring(1, json_.Length - 2)
 
         Try
             Dim host_name_ As String = Environment.MachineName
@@ -221,12 +230,15 @@ Public Class Form_ocorrencia_espera
                 dataStream.Write(byteArray, 0, byteArray.Length)
                 dataStream.Close()
             End Using
-            Dim _response As WebResponse = httpRequest_.GetResponse()
-            Dim content_response As String = ""
+            Dim content_response_ As String = ""
+            Using _response As WebResponse = httpRequest_.GetResponse()
+                Dim content_response As String = ""
 
 
-            Dim reader = New StreamReader(_response.GetResponseStream)
-            Dim content_response_ As String = Await reader.ReadToEndAsync()
+                Using reader = New StreamReader(_response.GetResponseStream)
+                    content_response_ = Await reader.ReadToEndAsync()
+                End Using
+            End Using
 
 
 
@@ -239,7 +251,7 @@ Public Class Form_ocorrencia_espera
                 _oc.espera_proximo_desarme = ck_aguardar_desarme.Checked
                 _oc.observacao_espera = txt_comentario.Text
                 _oc.id_motivo_espera = Combo_motivo.Text.Substring(0, 3)
-                _oc.motivo_espera = Combo_motivo.Text.Substring(3, Combo_motivo.Text.Length - 3)
+                _oc.motivo_espera = Combo_motivo.Text.Substring(Combo_motivo.Text.IndexOf(" - ") + 3)
 
                 Me.DialogResult = DialogResult.OK
                 MDI_.remove_tab_conta(Me.Dados_Ocorrencia.Item("id_cliente"))
@@ -280,8 +292,12 @@ Public Class Form_ocorrencia_espera
             httpResponse_ = CType(httpRequest_.GetResponse(), HttpWebResponse)
 
 
-            Dim content_response_ As New StreamReader(httpResponse_.GetResponseStream)
-            Dim resposta As String = Await content_response_.ReadToEndAsync()
+            Dim resposta As String = ""
+            Using httpResponse_
+                Using content_response_ As New StreamReader(httpResponse_.GetResponseStream)
+                    resposta = Await content_response_.ReadToEndAsync()
+                End Using
+            End Using
 
             If resposta.Length > 3 And resposta.ToString <> "401" Then
                 resposta = "{""Dados"": " & resposta & "}"
