@@ -121,8 +121,9 @@ Public Class Form_relatorio_rapido
 
     Private Sub grid_resultado_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles grid_resultado.CellClick
         Dim dgv As DataGridView = sender
+        Try
         If e.RowIndex <> -1 Then
-            Using row As DataGridViewRow = dgv.Rows(e.RowIndex)
+            Dim row As DataGridViewRow = dgv.Rows(e.RowIndex)
                 If e.ColumnIndex = 7 And row.Cells(11).Value.ToString.Length > 1 Then
                     MDI1.abre_frame(CInt(row.Cells(13).Value), CStr(row.Cells(11).Value), CInt(row.Cells(12).Value), CStr(row.Cells(5).Value), CInt(row.Cells(14).Value), CStr(row.Cells(20).Value))
 
@@ -137,10 +138,8 @@ Public Class Form_relatorio_rapido
                 ElseIf e.ColumnIndex = 9 Then
                     MDI1.CarregaPopUpMapa(row.Cells(17).Value.ToString, row.Cells(18).Value.ToString, CInt(row.Cells(10).Value))
                 End If
-            End Using
         End If
 
-        Try
         Catch ex As Exception
             Me.Invoke(New log_sistema(AddressOf MDI1.Log_atividades), "Grid Eventos Click" & Environment.NewLine & "ERRO:" & ex.Message)
         End Try
@@ -179,13 +178,19 @@ Public Class Form_relatorio_rapido
             Me.Invoke(New log_sistema(AddressOf MDI1.Log_atividades), "ERRO CONSULTA EVENTOS RELATÓRIO:" & Environment.NewLine & ex.Message)
             Dim Lista_resultado As New List(Of Modelos._eventos.evento)
             Return Lista_resultado
+        Finally
+            If httpResponse IsNot Nothing Then httpResponse.Close()
         End Try
     End Function
 
     Async Sub CarregaRelatorio_(parametros As Object)
         Dim strArr() As String = Split(parametros, ",")
         Dim evento_ = Await ConsultaEventos(strArr(0), strArr(1))
-        Me.Invoke(New CarregaDataGrid(AddressOf CarregaGrid), evento_)
+        Try
+            Me.Invoke(New CarregaDataGrid(AddressOf CarregaGrid), evento_)
+        Catch ex As ObjectDisposedException
+        Catch ex As InvalidOperationException
+        End Try
     End Sub
 
     Private Async Function ConsultaEventosRastreamento(id_cliente As Integer, intervalo As Integer, idDevice As Integer) As Task(Of List(Of Modelos._eventos.evento))
@@ -226,13 +231,19 @@ Public Class Form_relatorio_rapido
             Me.Invoke(New log_sistema(AddressOf MDI1.Log_atividades), "ERRO CONSULTA EVENTOS RELATÓRIO:" & Environment.NewLine & ex.Message)
             Dim Lista_resultado As New List(Of Modelos._eventos.evento)
             Return Lista_resultado
+        Finally
+            If httpResponse IsNot Nothing Then httpResponse.Close()
         End Try
     End Function
 
     Async Sub CarregaRelatorioRastreamento_(parametros As Object)
         Dim strArr() As String = Split(parametros, ",")
         Dim evento_ = Await ConsultaEventosRastreamento(strArr(0), strArr(1), strArr(2))
-        Me.Invoke(New CarregaDataGrid(AddressOf CarregaGrid), evento_)
+        Try
+            Me.Invoke(New CarregaDataGrid(AddressOf CarregaGrid), evento_)
+        Catch ex As ObjectDisposedException
+        Catch ex As InvalidOperationException
+        End Try
 
     End Sub
 
