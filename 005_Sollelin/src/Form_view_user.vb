@@ -9,13 +9,13 @@ Public Class Form_view_user
     Public _Usuario As Modelos._Cliente_novo.Usuario
 
     Private Sub Form_view_user_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-    End Sub
-
-    Private Sub Form_view_user_GiveFeedback(sender As Object, e As GiveFeedbackEventArgs) Handles Me.GiveFeedback
         If My.Settings.tema_cores = 1 Then
             Dim temas As New Tema_layout
             temas.AplayThemeControl(Me)
         End If
+    End Sub
+
+    Private Sub Form_view_user_GiveFeedback(sender As Object, e As GiveFeedbackEventArgs) Handles Me.GiveFeedback
 
     End Sub
 
@@ -193,7 +193,6 @@ Public Class Form_view_user
             Dim post As Modelos._RespostaUsuario = Await ConsultaUsuarioAsync(_Usuario.id)
             If post.codigo = 200 Then
                 _Usuario = post.dados
-                LoadImagens()
                 LoadUsuario()
             Else
                 Me.Invoke(New log_sistema(AddressOf tortaren.log_local), String.Format("Carrega Usuario{0}ERRO Servidor: {1}", Environment.NewLine, post.mensagem))
