@@ -91,8 +91,8 @@ Partial Public Class MDI
     Private Sub TabControl_eventos_DrawItem(sender As Object, e As System.Windows.Forms.DrawItemEventArgs) Handles TabControl_eventos.DrawItem
         Try
 
-            Dim imgClose As Image = New Bitmap(My.Resources.fechar_14)
-            Dim imgClose_off As Image = New Bitmap(My.Resources.fechar_14_off)
+            Dim imgClose As Image = My.Resources.fechar_14
+            Dim imgClose_off As Image = My.Resources.fechar_14_off
             Dim img As Image = imgClose_off
 
 
@@ -112,8 +112,10 @@ Partial Public Class MDI
             ' Theme 2 only changes the tab colours drawn here.
             If My.Settings.tema_cores = 2 Then
                 cor_selecionado = SystemColors.ControlDark
+                color_txt_normal.Dispose()
                 color_txt_normal = New SolidBrush(Color.White)
                 cor_normal = SystemColors.ControlDarkDark
+                color_txt_off.Dispose()
                 color_txt_off = New SolidBrush(Color.White)
             End If
 
@@ -127,11 +129,15 @@ Partial Public Class MDI
                 ' from its neighbours.
                 Dim tab_at As Rectangle = New Rectangle(New Point(tab_atual.Location.X, tab_atual.Location.Y - 3), New Size(tab_atual.Width + 1, tab_atual.Height + 3))
 
-                e.Graphics.FillRectangle(New SolidBrush(cor_selecionado), tab_at)
+                Using fundo As New SolidBrush(cor_selecionado)
+                    e.Graphics.FillRectangle(fundo, tab_at)
+                End Using
                 e.Graphics.DrawString(tabText, tabFont, color_txt_normal, New PointF(tab_atual.X, tab_atual.Y))
             Else
 
-                e.Graphics.FillRectangle(New SolidBrush(cor_normal), tab_atual)
+                Using fundo As New SolidBrush(cor_normal)
+                    e.Graphics.FillRectangle(fundo, tab_atual)
+                End Using
                 e.Graphics.DrawString(tabText, tabFont, color_txt_off, New PointF(tab_atual.X, tab_atual.Y))
             End If
 
@@ -143,6 +149,11 @@ Partial Public Class MDI
             Else
                 e.Graphics.DrawImage(img, New Point(tab_atual.X + (TabControl_eventos.GetTabRect(e.Index).Width - _imageLocation.X), _imageLocation.Y - 2))
             End If
+
+            color_txt_normal.Dispose()
+            color_txt_off.Dispose()
+            imgClose.Dispose()
+            imgClose_off.Dispose()
 
 
         Catch ex As Exception
@@ -237,7 +248,9 @@ Partial Public Class MDI
     Private Sub DrawBorder(con As Control, cor As System.Drawing.Color, espessura As Integer)
         ' Drawing through CreateGraphics is not kept, so the border disappears at the control's
         ' next repaint.
-        ControlPaint.DrawBorder(con.CreateGraphics(), con.ClientRectangle, cor, espessura, ButtonBorderStyle.Solid, cor, espessura, ButtonBorderStyle.Solid, cor, espessura, ButtonBorderStyle.Solid, cor, espessura, ButtonBorderStyle.Solid)
+        Using g As Graphics = con.CreateGraphics()
+            ControlPaint.DrawBorder(g, con.ClientRectangle, cor, espessura, ButtonBorderStyle.Solid, cor, espessura, ButtonBorderStyle.Solid, cor, espessura, ButtonBorderStyle.Solid, cor, espessura, ButtonBorderStyle.Solid)
+        End Using
     End Sub
 
 #End Region
@@ -389,8 +402,13 @@ Partial Public Class MDI
         tortaren.log_local(tortaren.UserConfig.nome & " - Finalizou a estação!")
         'POSICIONAMENTO
 
-        My.Settings.MDI_position = Me.Location
-        My.Settings.MDI_size = Me.Size
+        If Me.WindowState = FormWindowState.Normal Then
+            My.Settings.MDI_position = Me.Location
+            My.Settings.MDI_size = Me.Size
+        Else
+            My.Settings.MDI_position = Me.RestoreBounds.Location
+            My.Settings.MDI_size = Me.RestoreBounds.Size
+        End If
         My.Settings.MDI_state = Me.WindowState
 
         My.Settings.monitor_mdi = Me.Location
