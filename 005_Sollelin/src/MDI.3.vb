@@ -167,7 +167,7 @@ Partial Public Class MDI
                         Me.Invoke(New icone_alerta_(AddressOf icone_alerta), "bateria", True, "bateria_nivel_5", _painel.bat_nivel & " %")
                     ElseIf Convert.ToDecimal(_painel.bat_nivel) = 81 Or Convert.ToDecimal(_painel.bat_nivel) < 90 Then
                         Me.Invoke(New icone_alerta_(AddressOf icone_alerta), "bateria", True, "bateria_nivel_6", _painel.bat_nivel & " %")
-                    ElseIf Convert.ToDecimal(_painel.bat_nivel) > 91 Then
+                    ElseIf Convert.ToDecimal(_painel.bat_nivel) >= 90 Then
                         Me.Invoke(New icone_alerta_(AddressOf icone_alerta), "bateria", True, "bateria_nivel_7", _painel.bat_nivel & " %")
                     End If
                 Else
@@ -185,7 +185,7 @@ Partial Public Class MDI
                         Me.Invoke(New icone_alerta_(AddressOf icone_alerta), "bateria", True, "bateria_nivel_5", _painel.bat_nivel & " volts!")
                     ElseIf Convert.ToDecimal(_painel.bat_nivel) = 12.1 Or Convert.ToDecimal(_painel.bat_nivel) < 12.5 Then
                         Me.Invoke(New icone_alerta_(AddressOf icone_alerta), "bateria", True, "bateria_nivel_6", _painel.bat_nivel & " volts!")
-                    ElseIf Convert.ToDecimal(_painel.bat_nivel) > 12.5 Then
+                    ElseIf Convert.ToDecimal(_painel.bat_nivel) >= 12.5 Then
                         Me.Invoke(New icone_alerta_(AddressOf icone_alerta), "bateria", True, "bateria_nivel_7", _painel.bat_nivel & " volts!")
                     End If
                 End If
