@@ -493,11 +493,11 @@ Partial Public Class MDI
 
 #Region "Imagens cmd"
     Private Sub Stop_cameras(WD As Boolean)
-        Dim mosaico As String = "mosaico"
+        Dim mosaico As String = "mosaicop2p"
 
         If WD Then mosaico = "mosaicoWD"
 
-        ' The Stop command is written only when a process named "mosaico", or "mosaicoWD" when WD
+        ' The Stop command is written only when a process named "mosaicop2p", or "mosaicoWD" when WD
         ' is set, is running. It carries mosaic 0, an empty client and an empty camera list.
         If Process.GetProcessesByName(mosaico).Any Then
 
@@ -554,6 +554,8 @@ Partial Public Class MDI
         End If
     End Sub
 
+    Private _mmfBuffer As MemoryMappedFile
+
     Private Sub GravaBufferMemoria(mensagen As String)
 
         Try
@@ -563,13 +565,15 @@ Partial Public Class MDI
             ' offset 56. Offsets 0 to 53 are never written here. Each call overwrites the previous
             ' message, and a shorter message leaves the tail of the older one in place, so a
             ' reader must rely on the count.
-            Dim mmf As MemoryMappedFile = MemoryMappedFile.CreateOrOpen("tortarenMapFile", 50000)
-            Dim mma As MemoryMappedViewAccessor = mmf.CreateViewAccessor()
-            ' The count is in bytes, not characters: "ação" is 4 characters but 6 bytes. When this
-            ' call creates the 50000-byte mapping, the text can take at most 49944 bytes. A longer
-            ' text makes the write throw, the Catch logs it, and no command is sent.
-            mma.Write(54, CUShort(data.Length))
-            mma.WriteArray(56, data, 0, data.Length)
+            If _mmfBuffer Is Nothing Then _mmfBuffer = MemoryMappedFile.CreateOrOpen("tortarenMapFile", 50000)
+            Dim mmf As MemoryMappedFile = _mmfBuffer
+            Using mma As MemoryMappedViewAccessor = mmf.CreateViewAccessor()
+                ' The count is in bytes, not characters: "ação" is 4 characters but 6 bytes. When this
+                ' call creates the 50000-byte mapping, the text can take at most 49944 bytes. A longer
+                ' text makes the write throw, the Catch logs it, and no command is sent.
+                mma.Write(54, CUShort(data.Length))
+                mma.WriteArray(56, data, 0, data.Length)
+            End Using
 
         Catch ex As Exception
             Me.Invoke(New log_sistema(AddressOf Log_atividades), {"Grava Buffer Memoria:" & Environment.NewLine & "ERRO:" & ex.Message})
