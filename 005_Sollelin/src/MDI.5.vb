@@ -181,17 +181,19 @@ Partial Public Class MDI
                 ToolStripDropDownButton_filtra_con.Enabled = True
                 ToolStripComboBox_fabricante.Enabled = True
                 ToolStripButton_aplicar_filtro.Enabled = True
+                ToolStripComboBox_fabricante.Items.Clear()
+                ToolStripComboBox_fabricante.Items.Add("Todos")
+                ToolStripComboBox_fabricante.SelectedIndex = 0
                 Dim query = From r In Fabricantes_
                             Group r By g = r("tipo_modulo_ip") Into Group
                             Select Group.OrderBy(
                          Function(x) x("tipo_modulo_ip")).First()
-                Dim _tabela = query.CopyToDataTable()
-                ToolStripComboBox_fabricante.Items.Clear()
-                ToolStripComboBox_fabricante.Items.Add("Todos")
-                ToolStripComboBox_fabricante.SelectedIndex = 0
-                For Each c As DataRow In _tabela.Rows
-                    ToolStripComboBox_fabricante.Items.Add(c("tipo_modulo_ip"))
-                Next
+                If query.Any() Then
+                    Dim _tabela = query.CopyToDataTable()
+                    For Each c As DataRow In _tabela.Rows
+                        ToolStripComboBox_fabricante.Items.Add(c("tipo_modulo_ip"))
+                    Next
+                End If
             Else
                 ' Turning the filter off only disables its controls; the list is not reloaded
                 ' here.
@@ -470,7 +472,7 @@ Partial Public Class MDI
     End Sub
     Private Sub DataGridRadios_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridRadios.CellDoubleClick
         If e.RowIndex = -1 Then Exit Sub
-        linha_conexoes_ip_selecionada = e.RowIndex
+        linha_radios_selecionada = e.RowIndex
 
         Dim dgw As DataGridView = DirectCast(sender, DataGridView)
         Dim _id_cliente As Integer = dgw.Rows(e.RowIndex).Cells(1).Value
