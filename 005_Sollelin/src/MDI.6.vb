@@ -107,7 +107,7 @@ Partial Public Class MDI
             CarregaRadios()
 
         Catch ex As Exception
-
+            lbl_log_status.Text = ex.Message
         End Try
     End Sub
 
@@ -343,8 +343,9 @@ Partial Public Class MDI
 #End Region
 
     ''' <summary>
-    ''' When the row count differs the whole list is rebound. Otherwise the rows are taken to be the
-    ''' same devices, and only the status text in cell 12 is updated where status_conexao changed.
+    ''' When the row count differs the whole list is rebound. Otherwise rows are matched by position;
+    ''' if a customer id differs the list is rebound, else the status cells are updated where
+    ''' status_conexao changed.
     ''' The function never assigns its result, so callers always get False.
     ''' </summary>
     Public Function RefreshGridImagensDispositivos(grid As DataGridView, _dados As List(Of Device)) As Boolean
@@ -359,13 +360,18 @@ Partial Public Class MDI
 
         Else
 
+            Dim pos As Integer = -1
             For Each lin As ClienteImagensDispositivos.Device In temp
-                ' Matching is by id_cliente only. If a customer has several devices, the
-                ' comparison uses the last entry in _dados with that id, and the update goes to
-                ' the first grid row with that id. Last throws when no entry in _dados has the id.
-                Dim last As ClienteImagensDispositivos.Device = _dados.Last(Function(x) x.id_cliente = lin.id_cliente)
+                ' Matching is by position. The grid row and the entry in _dados at the same
+                ' index are compared; a different customer id means the set changed.
+                pos += 1
+                Dim last As ClienteImagensDispositivos.Device = _dados(pos)
+                If last.id_cliente <> lin.id_cliente Then
+                    grid.DataSource = _dados
+                    Exit For
+                End If
                 If lin.status_conexao <> last.status_conexao Then
-                    Dim myRow As DataGridViewRow = grid.Rows.Cast(Of DataGridViewRow)().Where(Function(r) r.Cells(1).Value = lin.id_cliente).First
+                    Dim myRow As DataGridViewRow = grid.Rows(pos)
                     Dim status_conexao As String = "conectado_0"
                     Dim status_conexao_verbose As String = "Status desconhecido"
 
@@ -380,8 +386,10 @@ Partial Public Class MDI
                         status_conexao_verbose = "OFF-LINE"
                     End If
 
-                    ' Only the text is refreshed here. The status image in cell 0 keeps its old
-                    ' value, because the formatting handler sets it only while the cell is empty.
+                    ' The status cell, the status image in cell 0 and the text are all refreshed,
+                    ' because the formatting handler sets the image only while the cell is empty.
+                    grid.Rows(myRow.Index).Cells(11).Value = last.status_conexao
+                    grid.Rows(myRow.Index).Cells(0).Value = DirectCast(My.Resources.ResourceManager.GetObject(status_conexao), System.Drawing.Image)
                     grid.Rows(myRow.Index).Cells(12).Value = status_conexao_verbose
                 End If
             Next
