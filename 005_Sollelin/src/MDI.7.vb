@@ -157,6 +157,9 @@ Partial Public Class MDI
     End Sub
 
     Private Sub botao_fecha_box_Click(sender As Object, e As EventArgs)
+        While box.Controls.Count > 0
+            box.Controls(0).Dispose()
+        End While
         box.Controls.Clear()
         Me.Controls.Remove(box)
     End Sub
@@ -172,6 +175,9 @@ Partial Public Class MDI
 
             If Form_aguardar_retorno_viagem.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 Me.SuspendLayout()
+                While box.Controls.Count > 0
+                    box.Controls(0).Dispose()
+                End While
                 box.Controls.Clear()
                 Me.Controls.Remove(box)
                 Me.ResumeLayout()
@@ -184,6 +190,9 @@ Partial Public Class MDI
 
     Private Sub limpar_box()
         Me.SuspendLayout()
+        While box.Controls.Count > 0
+            box.Controls(0).Dispose()
+        End While
         box.Controls.Clear()
         Me.Controls.Remove(box)
         Me.ResumeLayout()
@@ -212,10 +221,10 @@ Partial Public Class MDI
             Try
                 Dim strUrl As New System.Text.StringBuilder()
 
-                strUrl.Append("http://maps.google.com/maps?q=" + DadosCliente_new.cadastro.endereco + "+" + DadosCliente_new.cadastro.numero + ",+")
-                strUrl.Append(DadosCliente_new.cadastro.cidade + ",+")
-                strUrl.Append(DadosCliente_new.cadastro.uf + ",+")
-                strUrl.Append(DadosCliente_new.cadastro.cep)
+                strUrl.Append("http://maps.google.com/maps?q=" + WebUtility.UrlEncode(DadosCliente_new.cadastro.endereco) + "+" + WebUtility.UrlEncode(DadosCliente_new.cadastro.numero) + ",+")
+                strUrl.Append(WebUtility.UrlEncode(DadosCliente_new.cadastro.cidade) + ",+")
+                strUrl.Append(WebUtility.UrlEncode(DadosCliente_new.cadastro.uf) + ",+")
+                strUrl.Append(WebUtility.UrlEncode(DadosCliente_new.cadastro.cep))
 
                 If My.Settings.link_navegador Then
                     System.Diagnostics.Process.Start(strUrl.ToString())
@@ -241,7 +250,7 @@ Partial Public Class MDI
                 strUrl.Append("http://maps.google.com/maps?q=" + DadosCliente_new.cadastro.latitude + "%2C")
                 strUrl.Append(DadosCliente_new.cadastro.longitude)
 
-                If My.Settings.monitor_aux Then
+                If My.Settings.link_navegador Then
                     System.Diagnostics.Process.Start(strUrl.ToString())
                 Else
                     If My.Settings.monitor_aux Then
@@ -444,8 +453,10 @@ Partial Public Class MDI
 
             response = DirectCast(URLReq.GetResponse(), HttpWebResponse)
 
-            Dim reader = New StreamReader(response.GetResponseStream())
-            Dim strOut As String = reader.ReadToEnd()
+            Dim strOut As String
+            Using reader As New StreamReader(response.GetResponseStream())
+                strOut = reader.ReadToEnd()
+            End Using
             response.Close()
 
             If strOut.ToString() <> "401" Then
@@ -460,6 +471,8 @@ Partial Public Class MDI
             End If
 
         Catch ex As Exception
+
+            Me.Invoke(New log_sistema(AddressOf Log_atividades), "Consulta Feriados" & Environment.NewLine & "ERRO:" & ex.Message)
 
             Me.Invoke(Sub()
 
