@@ -140,13 +140,13 @@ Partial Public Class MDI
                 TableLayoutPanel1.SuspendLayout()
                 ' Only the first panel decides the layout. Model "85" collapses the schedule row
                 ' to height 0, and any other model shows it at 50.
-                If paineis_alarme.First.jfl_modelo = "85" Then
+                If paineis_alarme.Count > 0 AndAlso paineis_alarme.First.jfl_modelo = "85" Then
                     TableLayoutPanel1.RowStyles(3).Height = 0
                     SplitContainer_agenda.Visible = False
                 Else
                     TableLayoutPanel1.RowStyles(3).Height = 50
                     SplitContainer_agenda.Visible = True
-                    If paineis_alarme.First.Areas.Count > 0 Then
+                    If paineis_alarme.Count > 0 AndAlso paineis_alarme.First.Areas.Count > 0 Then
                         lbl_cliente_area_agenda.Text = paineis_alarme.First.Areas.First.descricao
                         Dim dataHoraInicio As DateTime = paineis_alarme.First.Areas.First.ultimo_acesso
                         ' Elapsed seconds since the area's last access, e.g. 10:00:00 to 10:02:30
@@ -176,7 +176,9 @@ Partial Public Class MDI
                 TableLayoutPanel1.ResumeLayout()
                 ' Icons are built from the form's DadosCliente_new.cadastro, not from the _cliente
                 ' argument.
-                Invoke(New _carrega_icones(AddressOf carrega_icones), DadosCliente_new.cadastro, paineis_alarme.First)
+                If paineis_alarme.Count > 0 Then
+                    Invoke(New _carrega_icones(AddressOf carrega_icones), DadosCliente_new.cadastro, paineis_alarme.First)
+                End If
 
             End If
 
@@ -191,7 +193,9 @@ Partial Public Class MDI
 
             End If
             TabControl_areas.ResumeLayout()
-            Invoke(New _carrega_icones(AddressOf carrega_icones), DadosCliente_new.cadastro, paineis_alarme.First)
+            If paineis_alarme.Count > 0 Then
+                Invoke(New _carrega_icones(AddressOf carrega_icones), DadosCliente_new.cadastro, paineis_alarme.First)
+            End If
 
         End If
 
