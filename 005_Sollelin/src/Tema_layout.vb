@@ -287,7 +287,9 @@ Public Class Tema_layout
     ''' same colour and width, drawn inside ClientRectangle.
     ''' </summary>
     Public Sub DrawBorder(ByVal con As Control, ByVal color As Color, ByVal width As Integer)
-        ControlPaint.DrawBorder(con.CreateGraphics, con.ClientRectangle, color, width, ButtonBorderStyle.Solid, color, width, ButtonBorderStyle.Solid, color, width, ButtonBorderStyle.Solid, color, width, ButtonBorderStyle.Solid)
+        Using g As Graphics = con.CreateGraphics()
+            ControlPaint.DrawBorder(g, con.ClientRectangle, color, width, ButtonBorderStyle.Solid, color, width, ButtonBorderStyle.Solid, color, width, ButtonBorderStyle.Solid, color, width, ButtonBorderStyle.Solid)
+        End Using
     End Sub
 
 End Class
