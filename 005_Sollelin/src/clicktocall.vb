@@ -43,7 +43,7 @@ Public Class clicktocall
         Try
             ' Lets the UI repaint before the blocking request.
             Application.DoEvents()
-            URL_chamada = modo & "://" & host & "/scripts/disca.php?destino=" & destino & "&ramal=" & origem & "&descricao=" & descricao
+            URL_chamada = modo & "://" & host & "/scripts/disca.php?destino=" & Uri.EscapeDataString(If(destino, "")) & "&ramal=" & Uri.EscapeDataString(If(origem, "")) & "&descricao=" & Uri.EscapeDataString(If(descricao, ""))
             Return RequestDadosWeb(URL_chamada)
 
         Catch exp As Exception
