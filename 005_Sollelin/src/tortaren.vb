@@ -66,7 +66,7 @@ Public Class tortaren
                 If MsgBox("O TORTAREN precisa de permissão para ler e gravar arquivos na pasta de instalação da estação, para garantir e permitir o perfeito funcionamento das funções de imagens." & Environment.NewLine & "Precisamos da sua permissão para configurar a pasta!" & Environment.NewLine & "Permitir ?", vbYesNo + vbQuestion, "Estação do TORTAREN - Permissões") = MsgBoxResult.Yes Then
                     ' Starts the permission helper and ends this instance, so the station must be
                     ' opened again afterwards.
-                    Process.Start(Environment.CurrentDirectory & "\" & "SerPermissionFolder.exe")
+                    Process.Start(My.Application.Info.DirectoryPath & "\" & "SerPermissionFolder.exe")
                     Environment.Exit(0)
                 Else
 
@@ -93,13 +93,13 @@ Public Class tortaren
             Form_seleciona_servidor1.Dispose()
         End If
         Exit Sub
-' Any error in Main ends up here. Form_erro is shown modeless and Main then returns.
+' Any error in Main ends up here. Form_erro is shown modally and Main returns once it closes.
 erro_show:
-        Form_seleciona_servidor1.add_log_(Err.Source.ToString & Environment.NewLine & Err.Description)
+        If Form_seleciona_servidor1 IsNot Nothing Then Form_seleciona_servidor1.add_log_(Err.Source.ToString & Environment.NewLine & Err.Description)
 
         Dim frm_erro As New Form_erro
         frm_erro.lbl_mensagem.Text = Err.Source.ToString & Environment.NewLine & Err.Description
-        frm_erro.Show()
+        frm_erro.ShowDialog()
 
         Err.Clear()
     End Sub
@@ -113,7 +113,7 @@ erro_show:
             Return True
         Catch ex As Exception
             If MessageBox.Show("O TORTAREN, utiliza o componente WebView2 da Microsoft, para continuar será necessário instalar a versão mais recentes disponível ." & Environment.NewLine & "Só será possível acessar conexões P2P depois de instalar o componente!" & Environment.NewLine & "Instalar agora? ", "WebView2 Ausente", MessageBoxButtons.YesNo, MessageBoxIcon.Information) = DialogResult.Yes Then
-                Process.Start(Environment.CurrentDirectory & "\" & "MicrosoftEdgeWebview2Setup.exe")
+                Process.Start(My.Application.Info.DirectoryPath & "\" & "MicrosoftEdgeWebview2Setup.exe")
                 Environment.Exit(0)
             Else
                 Environment.Exit(0)
