@@ -262,10 +262,9 @@ Public Class Form_registro_ocorrencia
     Private Async Sub salvar()
 
         Dim json_ As String = JsonConvert.SerializeObject(Dados_Ocorrencia.Table, Newtonsoft.Json.Formatting.Indented)
-        json_ = json_.Replace("[", "")
-        json_ = json_.Replace("]", "")
-        json_ = json_.Replace("{", "")
-        json_ = json_.Replace("}", "")
+        json_ = json_.Trim()
+        json_ = json_.Substring(1, json_.Length - 2).Trim()
+        json_ = json_.Substring(1, json_.Length - 2)
 
         Try
             Dim host_name_ As String = Environment.MachineName
