@@ -46,6 +46,9 @@ Public Class tortaren
 
     Public Overloads Shared Sub Main()
         On Error GoTo erro_show
+        ' The viewers (Imagens), programmers and helpers are started from the working directory, which a
+        ' start from another folder would leave elsewhere.
+        Environment.CurrentDirectory = My.Application.Info.DirectoryPath
         Application.EnableVisualStyles()
         Application.DoEvents()
 
