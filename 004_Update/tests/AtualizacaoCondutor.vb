@@ -9,7 +9,7 @@ Imports System.Windows.Forms
 ''' <summary>
 ''' Run by the tests as a process of its own, since the updater ends its process (End): starts the
 ''' updater through its entry point and plays the user on its windows as the arguments say
-''' (aceitar or recusar; cancelar, then sair once the download is cancelled), printing what it sees. Started with no arguments it stands
+''' (aceitar or recusar; cancelar; sair once a download has ended as cancelled), printing what it sees. Started with no arguments it stands
 ''' for the station that the updater downloads and starts, and says so.
 ''' </summary>
 Module AtualizacaoCondutor
@@ -61,7 +61,7 @@ Module AtualizacaoCondutor
             cancelou = True
             Dizer("cancelar | " & Estado(principal))
             Clicar(principal, "btCancelar")
-        ElseIf roteiro.Contains("sair") AndAlso Not saiu AndAlso cancelou AndAlso Controle(principal, "btDownload").Enabled Then
+        ElseIf roteiro.Contains("sair") AndAlso Not saiu AndAlso Controle(principal, "lblstat").Text = "Cancelado" AndAlso Controle(principal, "btDownload").Enabled Then
             saiu = True
             Dizer("sair | " & Estado(principal))
             Clicar(principal, "btsair")

@@ -129,6 +129,17 @@ Public Class AtualizacaoTests
     End Sub
 
     <Fact>
+    Public Sub Sem_a_pasta_imagens_o_download_mostra_o_erro_e_volta_ao_inicio()
+        Directory.Delete(NoPrograma("imagens"))
+        Servir("1")
+        Dim r = Rodar("aceitar sair")
+        Assert.Equal(0, r.codigo)
+        Assert.Contains("mensagem Error", r.saida)
+        Assert.Contains("sair | Cancelado", r.saida)
+        Assert.False(File.Exists(NoPrograma("TORTAREN Estação.exe")))
+    End Sub
+
+    <Fact>
     Public Sub Tipo_0_inicia_o_setup_da_arquitetura_da_maquina()
         Servir("0")
         Dim saida = Rodar("aceitar", registroMono:=True).saida
