@@ -128,6 +128,10 @@ Public Class Formularios_Tests
             Assert.False(concluir.Enabled)
             Achar(Of CheckBox)(Etapa(f), "ck_concluida").Checked = True
             Assert.False(Achar(Of Button)(Etapa(f), "Button_avancar").Enabled)
+            ' Unchecking gives the customer-comment option back.
+            Achar(Of CheckBox)(Etapa(f), "ck_concluida").Checked = False
+            Assert.True(Achar(Of CheckBox)(Etapa(f), "ck_comentario_cliente").Enabled)
+            Achar(Of CheckBox)(Etapa(f), "ck_concluida").Checked = True
             concluir.PerformClick()
 
             Esperar(Function() f.IsDisposed)
@@ -135,6 +139,31 @@ Public Class Formularios_Tests
             Assert.Equal(12, f._oc.status)
             Dim oc = servidor.Item("ocorrencias", 103)
             Assert.Equal({12, 1}, {CInt(oc("status")), CInt(oc("concluida"))})
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Espera_grava_o_motivo_e_o_comentario_como_escritos_e_desliga_o_aguardar_desarme()
+        ' A copy of occurrence 102 that an earlier wait left waiting for the next disarm.
+        Dim copia = CType(servidor.Item("ocorrencias", 102).DeepClone(), JObject)
+        copia("id") = 192
+        copia("espera_proximo_desarme") = 1
+        CType(servidor.Servidor.Dados("ocorrencias"), JArray).Add(copia)
+        Using mdi = New MDI()
+            Dim oc = New _ocorrencias.ocorrencia With {.id = 192, .status = 1}
+            Dim f = New Form_ocorrencia_espera With {.MDI_ = mdi, .ID_ocorrencia = 192, ._oc = oc}
+            f.Show()
+            Dim motivo = Achar(Of ComboBox)(f, "Combo_motivo")
+            Esperar(Function() motivo.Items.Count > 1 AndAlso f.Dados_Ocorrencia IsNot Nothing)
+            motivo.SelectedIndex = 1
+            Achar(Of TextBox)(f, "txt_comentario").Text = "Cliente pede retorno [portão 2]"
+            Achar(Of Button)(f, "Button_confirma").PerformClick()
+
+            Esperar(Function() f.IsDisposed)
+            Assert.Equal("Aguardando chegada da viatura", oc.motivo_espera)
+            Dim salva = servidor.Item("ocorrencias", 192)
+            Assert.Equal("Cliente pede retorno [portão 2]", CStr(salva("observacao_espera")))
+            Assert.Equal(0, CInt(salva("espera_proximo_desarme")))
         End Using
     End Sub
 

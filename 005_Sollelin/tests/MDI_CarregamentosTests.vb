@@ -4,6 +4,7 @@ Imports System.IO
 Imports System.Linq
 Imports System.Net
 Imports System.Net.Sockets
+Imports System.Reflection
 Imports System.Threading
 Imports System.Windows.Forms
 Imports Newtonsoft.Json.Linq
@@ -193,6 +194,13 @@ Public Class MDI_CarregamentosTests
                     End Function
         Assert.True(Ativo(atencao))
         Assert.False(Ativo(icones.Controls("comunicacao")))
+
+        ' The battery icon's tooltip follows the level: 90 % (lithium) and 12.5 volts (lead) are the top step.
+        Dim dica = CType(GetType(MDI).GetField("_tolt", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(e.Mdi), ToolTip)
+        For Each nivel In {(False, 13.0F), (True, 90.0F), (False, 12.5F)}
+            e.Mdi.carrega_icones(New Modelos._Cliente_novo.Cadastro, New Modelos._Cliente_novo.Paineis_Alarme With {.bat_litio = nivel.Item1, .bat_nivel = nivel.Item2})
+            Assert.Equal(nivel.Item2 & If(nivel.Item1, " %", " volts!"), dica.GetToolTip(icones.Controls("bateria")))
+        Next
     End Sub
 
     <Fact>
