@@ -4,7 +4,7 @@ Imports Newtonsoft.Json.Linq
 ''' <summary>
 ''' Registra a partida (veranista) ou o retorno de viagem do cliente id_cliente. viajando é o estado
 ''' da nota de viagem que abriu a janela; o registro grava o estado oposto. Para o veranista,
-''' viajando ligado quer dizer cliente em casa (MDI.3), então a partida desliga o mesmo campo.
+''' viajando ligado quer dizer cliente em casa (MDI.Icones), então a partida desliga o mesmo campo.
 ''' </summary>
 Public Class Form_viajando
     Public MDI1 As MDI

@@ -12,7 +12,7 @@ Imports Sollelin
 Imports Xunit
 
 ''' <summary>
-''' The main window's loaders (MDI.12.vb) against the server stand-in running in this process. As in
+''' The main window's loaders (MDI.Carregamentos.vb) against the server stand-in running in this process. As in
 ''' the other 005 tests, the window lives on the test thread, which pumps its messages while waiting
 ''' (Mono sends every WinForms async continuation to one thread).
 ''' </summary>

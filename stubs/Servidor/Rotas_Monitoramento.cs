@@ -1,4 +1,4 @@
-// Stand-in routes for the lists of the station's main window (005, class MDI, MDI.12.vb): the
+// Stand-in routes for the lists of the station's main window (005, class MDI, MDI.Carregamentos.vb): the
 // occurrence tree (parameters and open occurrences), the live events, the status tabs (faults,
 // panels without their periodic test, disarmed areas, imaging devices, IP/GPRS connections,
 // radios, stays, keys out of the central) and an area's schedule. Every answer is read from the
