@@ -37,6 +37,7 @@ Partial Public Class ControlPaineisAlarme
         ' same area id refreshes the existing node instead of adding a duplicate.
         If random.Length > 0 Then
             tn_area = random(0)
+            tn_area.Remove()
         Else
             tn_area = New TreeNode
         End If
