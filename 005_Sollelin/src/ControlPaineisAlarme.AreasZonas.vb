@@ -31,12 +31,12 @@ Partial Public Class ControlPaineisAlarme
         End If
 
         ' cria o treenode ou pega o existente
-        Dim random = TreeView_areas.Nodes.Find("area_" & Area.id, True)
+        Dim _node_area = TreeView_areas.Nodes.Find("area_" & Area.id, True)
         Dim tn_area As TreeNode
         ' Find searches the whole tree and takes the first match, so calling this again for the
         ' same area id refreshes the existing node instead of adding a duplicate.
-        If random.Length > 0 Then
-            tn_area = random(0)
+        If _node_area.Length > 0 Then
+            tn_area = _node_area(0)
             tn_area.Remove()
         Else
             tn_area = New TreeNode
@@ -156,10 +156,10 @@ Partial Public Class ControlPaineisAlarme
             Dim legenda = converte_legenda_zona(Area_status, zona.status_alarme, zona.status_zona)
 
             ' cria o treenode ou pega o existente
-            Dim random = TreeView_areas.Nodes.Find("zona_" & zona.id, True)
+            Dim _node_zona = TreeView_areas.Nodes.Find("zona_" & zona.id, True)
             Dim TN_zona As TreeNode
-            If random.Length > 0 Then
-                TN_zona = random(0)
+            If _node_zona.Length > 0 Then
+                TN_zona = _node_zona(0)
                 TN_zona.Remove()
             Else
                 TN_zona = New TreeNode

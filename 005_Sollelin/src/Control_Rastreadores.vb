@@ -136,14 +136,14 @@ Public Class Control_Rastreadores
         FlowLayout_IO.Controls.Clear()
 
         ' Last throws when no tracker has this id, and takes the final one when the id repeats.
-        Dim _Cliente_novo = dados.Last(Function(s) s.id = id)
+        Dim rastreador = dados.Last(Function(s) s.id = id)
 
         'seleciona o rastreador
 
         Dim Control1 As Control_velocidade
 
 
-        For Each item In _Cliente_novo.tanques
+        For Each item In rastreador.tanques
 
             Dim litros As Decimal = item.capacidade
             Dim Control_tanque1 As New Control_tanque
@@ -162,7 +162,7 @@ Public Class Control_Rastreadores
         Next
 
 
-        For Each item In _Cliente_novo.sensores
+        For Each item In rastreador.sensores
 
             Dim Control_sensor1 As New Control_sensor
             Control_sensor1.Name = "Control_sensor" & item.numero
@@ -180,12 +180,12 @@ Public Class Control_Rastreadores
         Control1.Dock = DockStyle.Left
         Control1.Width = 60
         Control1.Legenda("Km/h")
-        Control1.valor = _Cliente_novo.velocidade
+        Control1.valor = rastreador.velocidade
         MyPanel_itens.Controls.Add(Control1)
         Control1.Mostrador()
 
         ' The flow panel keeps add order, so outputs come before inputs.
-        For Each item In _Cliente_novo.saidas
+        For Each item In rastreador.saidas
 
 
             Dim Control1_output = New Control_output
@@ -197,7 +197,7 @@ Public Class Control_Rastreadores
 
         Next
 
-        For Each item In _Cliente_novo.entradas
+        For Each item In rastreador.entradas
 
             Dim Control_entrada = New Control_input
             Control_entrada.Name = "Control_input" & item.numero

@@ -51,16 +51,16 @@ Public Class Form_arquivos_ocorrencia
 
         Dim image As System.Drawing.Image
 
-        Dim mainHtml As Byte()
+        Dim dados_foto As Byte()
         Try
             Using webClient As New WebClient
-                mainHtml = webClient.DownloadData(url)
+                dados_foto = webClient.DownloadData(url)
             End Using
         Catch ex As WebException
             Exit Sub
         End Try
 
-        image = New Bitmap(New MemoryStream(mainHtml))
+        image = New Bitmap(New MemoryStream(dados_foto))
 
 
         Dim frm As New Form_view_foto()

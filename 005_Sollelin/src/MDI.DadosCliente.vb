@@ -461,10 +461,10 @@ Partial Public Class MDI
 
             If strOut.ToString() <> "401" Then
 
-                Dim clientes As List(Of Modelos.Feriado) = JsonConvert.DeserializeObject(Of List(Of Modelos.Feriado))(strOut)
+                Dim feriados As List(Of Modelos.Feriado) = JsonConvert.DeserializeObject(Of List(Of Modelos.Feriado))(strOut)
 
-                If clientes.Count >= 1 Then
-                    feriado = clientes(0)
+                If feriados.Count >= 1 Then
+                    feriado = feriados(0)
                     feriado.feriado = True
                 End If
 

@@ -93,7 +93,7 @@ Partial Public Class MDI
 
         Dim supervisaoserver As _ServidorStatus
         Dim proc As Task
-        supervisaoserver = Await ConsultaStatusSerivodr()
+        supervisaoserver = Await ConsultaStatusServidor()
         ' The branch runs on a pool thread, so every control change goes back through Invoke.
         proc = New Task(Sub()
 
@@ -120,7 +120,7 @@ Partial Public Class MDI
     ''' Queries the supervision endpoint. It never throws: every failure gives a new
     ''' _ServidorStatus, whose default value decides what the status bar shows.
     ''' </summary>
-    Private Async Function ConsultaStatusSerivodr() As Task(Of _ServidorStatus)
+    Private Async Function ConsultaStatusServidor() As Task(Of _ServidorStatus)
 
 
         Dim servidor_status As String
