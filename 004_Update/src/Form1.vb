@@ -15,7 +15,6 @@ Public Class Form1
         Dim httpRequest As System.Net.HttpWebRequest = Nothing
         Dim httpResponse As System.Net.HttpWebResponse = Nothing
         Dim uri As New Uri("http://updates.example/repositorio/estacao/64/update_new.php")
-        Dim reader As System.IO.Stream = Nothing
 
         Try
             ' Create a request using the URL.

@@ -12,7 +12,6 @@ Partial Public Class ControlPaineisAlarme
     End Sub
 
     Private Sub TreeView_areas_DrawNode(sender As Object, e As DrawTreeNodeEventArgs) Handles TreeView_areas.DrawNode
-        Dim brush As Brush = New SolidBrush(Color.Black)
         Dim brush2 As Brush = New SolidBrush(Color.FromArgb(65, 65, 65))
 
         Dim font As Font = Me.Font
@@ -53,7 +52,6 @@ Partial Public Class ControlPaineisAlarme
             End If
             _image.Dispose()
         End If
-        brush.Dispose()
         brush2.Dispose()
     End Sub
 

@@ -84,7 +84,6 @@ Public Class Form_ocorrencia_espera
             Dim uri_ As New Uri(rota_consultaclientes)
 
 
-            Dim requestStream As Stream = Nothing
 
             httpRequest_ = CType(WebRequest.Create(uri_), HttpWebRequest)
             httpRequest_.Method = "GET"
@@ -120,7 +119,6 @@ Public Class Form_ocorrencia_espera
             Dim uri_ As New Uri(rota_consultaclientes)
 
 
-            Dim requestStream As Stream = Nothing
 
             httpRequest_ = CType(WebRequest.Create(uri_), HttpWebRequest)
             httpRequest_.Method = "GET"
@@ -232,7 +230,6 @@ Public Class Form_ocorrencia_espera
             End Using
             Dim content_response_ As String = ""
             Using _response As WebResponse = httpRequest_.GetResponse()
-                Dim content_response As String = ""
 
 
                 Using reader = New StreamReader(_response.GetResponseStream)
@@ -283,7 +280,6 @@ Public Class Form_ocorrencia_espera
             Dim uri_ As New Uri(rota_consultaclientes)
 
 
-            Dim requestStream As Stream = Nothing
 
             httpRequest_ = CType(WebRequest.Create(uri_), HttpWebRequest)
             httpRequest_.Method = "GET"

@@ -150,7 +150,6 @@ Public Class Form_relatorio_rapido
         Dim httpRequest As HttpWebRequest = Nothing
         Dim httpResponse As HttpWebResponse = Nothing
         Dim uri As Uri = New Uri(Url)
-        Dim stream As Stream = Nothing
         Dim Dados As Modelos._eventos
         Try
             httpRequest = HttpWebRequest.Create(uri)
@@ -198,7 +197,6 @@ Public Class Form_relatorio_rapido
         Dim httpRequest As HttpWebRequest = Nothing
         Dim httpResponse As HttpWebResponse = Nothing
         Dim uri As Uri = New Uri(Url)
-        Dim stream As Stream = Nothing
         Dim Dados As Modelos._eventos
 
         Try

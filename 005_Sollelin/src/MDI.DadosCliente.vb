@@ -444,7 +444,6 @@ Partial Public Class MDI
             Dim URLReq As HttpWebRequest = Nothing
             Dim response As HttpWebResponse = Nothing
             Dim uriVar As New Uri(url)
-            Dim param As Stream = Nothing
 
             URLReq = DirectCast(WebRequest.Create(uriVar), HttpWebRequest)
             URLReq.Method = "GET"
