@@ -132,8 +132,6 @@ Public Class Control_Rastreadores
         While FlowLayout_IO.Controls.Count > 0
             FlowLayout_IO.Controls(0).Dispose()
         End While
-        MyPanel_itens.Controls.Clear()
-        FlowLayout_IO.Controls.Clear()
 
         ' Last throws when no tracker has this id, and takes the final one when the id repeats.
         Dim rastreador = dados.Last(Function(s) s.id = id)

@@ -157,11 +157,7 @@ Partial Public Class MDI
     End Sub
 
     Private Sub botao_fecha_box_Click(sender As Object, e As EventArgs)
-        While box.Controls.Count > 0
-            box.Controls(0).Dispose()
-        End While
-        box.Controls.Clear()
-        Me.Controls.Remove(box)
+        limpar_box()
     End Sub
 
     Private Sub cmd_botao_retorno_viagem_box_Click(sender As Object, e As EventArgs)
@@ -174,13 +170,7 @@ Partial Public Class MDI
             Form_aguardar_retorno_viagem.MDI1 = Me
 
             If Form_aguardar_retorno_viagem.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                Me.SuspendLayout()
-                While box.Controls.Count > 0
-                    box.Controls(0).Dispose()
-                End While
-                box.Controls.Clear()
-                Me.Controls.Remove(box)
-                Me.ResumeLayout()
+                limpar_box()
 
                 Me.Invoke(New chamar_sub_parametro_inteiro(AddressOf AtualizaCliente), CInt(Me.lbl_IDCliente.Text))
 
@@ -190,10 +180,10 @@ Partial Public Class MDI
 
     Private Sub limpar_box()
         Me.SuspendLayout()
+        ' Disposing each control also takes it out of the box.
         While box.Controls.Count > 0
             box.Controls(0).Dispose()
         End While
-        box.Controls.Clear()
         Me.Controls.Remove(box)
         Me.ResumeLayout()
     End Sub
