@@ -566,8 +566,7 @@ Partial Public Class MDI
             ' message, and a shorter message leaves the tail of the older one in place, so a
             ' reader must rely on the count.
             If _mmfBuffer Is Nothing Then _mmfBuffer = MemoryMappedFile.CreateOrOpen("tortarenMapFile", 50000)
-            Dim mmf As MemoryMappedFile = _mmfBuffer
-            Using mma As MemoryMappedViewAccessor = mmf.CreateViewAccessor()
+            Using mma As MemoryMappedViewAccessor = _mmfBuffer.CreateViewAccessor()
                 ' The count is in bytes, not characters: "ação" is 4 characters but 6 bytes. When this
                 ' call creates the 50000-byte mapping, the text can take at most 49944 bytes. A longer
                 ' text makes the write throw, the Catch logs it, and no command is sent.
