@@ -122,7 +122,7 @@ Partial Public Class MDI
             Invoke(New _CarregaDadosClienteNovo(AddressOf CarregaClienteNovo), cliente_resp.dados)
         Else
             Invoke(New Action(Sub() Invoke(New log_sistema(AddressOf Log_atividades), cliente_resp.mensagem)))
-            lbl_log_status.Text = cliente_resp.mensagem
+            Invoke(New log_sistema(AddressOf mostra_log), cliente_resp.mensagem)
         End If
     End Sub
 
@@ -132,7 +132,7 @@ Partial Public Class MDI
             Invoke(New _CarregaDadosClienteNovoHistorico(AddressOf CarregaClienteNovoHistorico), historico_resp.dados)
         Else
             Invoke(New Action(Sub() Invoke(New log_sistema(AddressOf Log_atividades), historico_resp.mensagem)))
-            lbl_log_status.Text = historico_resp.mensagem
+            Invoke(New log_sistema(AddressOf mostra_log), historico_resp.mensagem)
         End If
     End Sub
 

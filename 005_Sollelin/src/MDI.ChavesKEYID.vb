@@ -55,7 +55,7 @@ Partial Public Class MDI
 
         Try
 
-            Dim urlBase As String = "http://" & host_servidor & "/API/keyid/?id_cliente=" & id_cliente & "&usuario=" & usuario & "&senha=" & senha
+            Dim urlBase As String = "http://" & host_servidor & "/API/keyid/?id_cliente=" & id_cliente & "&usuario=" & Net.WebUtility.UrlEncode(usuario) & "&senha=" & Net.WebUtility.UrlEncode(senha)
             Dim request As System.Net.HttpWebRequest = Nothing
             Dim response As Net.HttpWebResponse = Nothing
             Dim uri As New Uri(urlBase)
@@ -107,6 +107,7 @@ Partial Public Class MDI
     Private Async Sub CarregaKEYID(id_cliente As Integer, usuario As String, senha As String)
         If TabControl_cadastro.TabCount = 9 Then
             Dim controle_key_id = DirectCast(TabControl_cadastro.Controls.Find("ControlKEYID1", True)(0), ControlKEYID)
+            controle_key_id.Carregar(Await ConsultaKEYID(id_cliente, usuario, senha))
         End If
 
         If TabControl_cadastro.TabCount = 8 Then
@@ -140,7 +141,7 @@ Partial Public Class MDI
 
             Try
                 Dim host_execucao As String = System.Environment.MachineName
-                Dim url As String = "http://" & host_servidor & "/API/keyid/?usuario=" & DadosCliente_new.cadastro.key_id_usuario & "&senha=" & DadosCliente_new.cadastro.key_id_senha & "&id=" & ID_Dispositivo
+                Dim url As String = "http://" & host_servidor & "/API/keyid/?usuario=" & Net.WebUtility.UrlEncode(DadosCliente_new.cadastro.key_id_usuario) & "&senha=" & Net.WebUtility.UrlEncode(DadosCliente_new.cadastro.key_id_senha) & "&id=" & ID_Dispositivo
 
 
                 Dim postData As String = "{}"
@@ -196,7 +197,7 @@ Partial Public Class MDI
 
             Try
                 Dim host_execucao As String = System.Environment.MachineName
-                Dim url As String = "http://" & host_servidor & "/API/keyid/?usuario=" & DadosCliente_new.cadastro.key_id_usuario & "&senha=" & DadosCliente_new.cadastro.key_id_senha & "&id=" & ID_Dispositivo
+                Dim url As String = "http://" & host_servidor & "/API/keyid/?usuario=" & Net.WebUtility.UrlEncode(DadosCliente_new.cadastro.key_id_usuario) & "&senha=" & Net.WebUtility.UrlEncode(DadosCliente_new.cadastro.key_id_senha) & "&id=" & ID_Dispositivo
 
 
                 Dim postData As String = "{}"

@@ -136,8 +136,17 @@ Public Class MDI_CarregamentosTests
     <Fact>
     Public Sub Abrir_cliente_preenche_cadastro_usuarios_e_abas()
         Dim cliente = e.Servidor.Colecao("clientes").AsEnumerable().First(Function(c) CInt(c("cadastro")("ID")) = 1)
-        e.Mdi.CarregaCliente(1)
-        e.Esperar(Function() e.Controle(Of Label)("lbl_cadastro_conta").Text = "1001" AndAlso e.Controle(Of DataGridView)("grid_diario_central").Rows.Count > 0)
+        Dim senha = cliente("cadastro")("key_id_senha")
+        cliente("cadastro")("key_id_senha") = "k+1001" ' a "+" in the query string would read as a space
+        Try
+            e.Mdi.CarregaCliente(1)
+            e.Esperar(Function() e.Controle(Of Label)("lbl_cadastro_conta").Text = "1001" AndAlso e.Controle(Of DataGridView)("grid_diario_central").Rows.Count > 0)
+            e.Esperar(Function() e.Mdi.Controls.Find("ControlKEYID1", True).Length = 1)
+            Dim dispositivos = CType(e.Mdi.Controls.Find("ControlKEYID1", True)(0).Controls.Find("grid_dispositivos", True)(0), DataGridView)
+            e.Esperar(Function() dispositivos.Rows.Count = 2)
+        Finally
+            cliente("cadastro")("key_id_senha") = senha
+        End Try
 
         Assert.Equal(CStr(cliente("cadastro")("nome_fantazia")), e.Controle(Of Label)("lbl_nome_fantasia").Text)
         Assert.Equal(1, e.Mdi.id_cliente_aberto)
@@ -147,6 +156,22 @@ Public Class MDI_CarregamentosTests
         Assert.Equal(CType(cliente("Telefones"), JArray).Count, telefones.Rows.Count)
         Assert.NotNull(cadastro.TabPages("TabPageChaveiros"))
         Assert.NotNull(e.Controle(Of TabControl)("TabControl_areas").TabPages("TabPageImagens"))
+
+        ' A client the server doesn't know: its message reaches the status bar from the window's thread.
+        Dim barra = e.Controle(Of StatusStrip)("StatusStrip1").Items("lbl_log_status")
+        Dim threads = New List(Of Integer)()
+        Dim registra As EventHandler = Sub() threads.Add(Thread.CurrentThread.ManagedThreadId)
+        AddHandler barra.TextChanged, registra
+        e.Mdi.CarregaCliente(999)
+        Dim aviso As Form_erro = Nothing
+        e.Esperar(Function()
+                      aviso = Application.OpenForms.OfType(Of Form_erro)().FirstOrDefault()
+                      Return barra.Text = "Cliente 999 não encontrado" AndAlso aviso IsNot Nothing
+                  End Function)
+        RemoveHandler barra.TextChanged, registra
+        aviso.Close()
+        e.Esperar(Function() aviso.IsDisposed)
+        Assert.All(threads, Sub(t) Assert.Equal(Thread.CurrentThread.ManagedThreadId, t))
     End Sub
 
     <Fact>
