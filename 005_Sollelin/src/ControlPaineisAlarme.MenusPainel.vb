@@ -382,7 +382,7 @@ Partial Public Class ControlPaineisAlarme
     Private Sub mnu_area_armar_dormir_Click(sender As Object, e As EventArgs)
         Dim menuright As ToolStripMenuItem = sender
         Dim parametro As parametros_mnu_comando = menuright.Tag
-        RaiseEvent _enviar_comando_tcp("ARM," & parametro.id_particao & ",AWAY, " & parametro.senha_master & ";" & parametro.id_painel & ";REPOSTA")
+        RaiseEvent _enviar_comando_tcp("ARM," & parametro.id_particao & ",AWAY," & parametro.senha_master & ";" & parametro.id_painel & ";REPOSTA")
     End Sub
 
 
@@ -687,9 +687,10 @@ Partial Public Class ControlPaineisAlarme
     End Function
 
     ''' <summary>
-    ''' The Tag of each item points to its sibling here, but the zone click handlers read Tag as the
-    ''' zone's TreeNode, so Tag must be replaced before a click. Anular must stay at index 0 and
-    ''' Normalizar at index 1, because the handlers toggle Items(0) and Items(1).
+    ''' The Tag of Anular and Normalizar points to its sibling here and Aplicar's is False, but the
+    ''' zone click handlers read Tag as the zone's TreeNode and Aplicar's as its
+    ''' _parametros_aplica_anulacao, so each Tag must be replaced before a click. Anular must stay at
+    ''' index 0 and Normalizar at index 1, because the handlers toggle Items(0) and Items(1).
     ''' </summary>
     Public Function _Menu_Anulacao_Zona(id As Integer, anulada As Boolean) As ContextMenuStrip
         Dim menu_zona_anular As New ToolStripMenuItem
@@ -728,6 +729,7 @@ Partial Public Class ControlPaineisAlarme
         menu_zonas.Items.Add(menu_zona_anular)
         menu_zonas.Items.Add(menu_zona_normalize)
         menu_zonas.Items.Add(separador)
+        menu_zonas.Items.Add(menu_zona_aplicar)
 
         Return menu_zonas
 

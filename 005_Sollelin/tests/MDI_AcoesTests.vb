@@ -56,6 +56,7 @@ Public Class MDI_AcoesTests
         tortaren.UserConfig = New SessaoLogin.perfil_Usuario_ With {.id = 1, .nome = "Ana Operadora", .telefonia_numero_ramal = "201"}
         ' The screens that login leaves: a client's image tab builds its layout menus from them.
         tortaren.imagens_telas = servidor.Servidor.Colecao("imagens_telas").ToObject(Of System.Collections.Generic.List(Of Modelos._v3.imagens_hls_tela))()
+        tortaren.Configuracoes = servidor.Servidor.Colecao("configuracoes").ToObject(Of System.Data.DataTable)().Rows(0)
         SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
     End Sub
 
@@ -132,6 +133,27 @@ Public Class MDI_AcoesTests
                 .Invoke(arvore, New Object() {New TreeNodeMouseClickEventArgs(arvore.Nodes.Find("area_4", True)(0), MouseButtons.Left, 1, 0, 0)})
             Assert.Equal("Cerca elétrica", agenda.Text)
             Esperar(Function() desenho.Image IsNot anterior)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Armar_sair_pelo_menu_da_area_manda_a_senha_no_seu_campo()
+        servidor.Painel("Areas").AsEnumerable().First(Function(a) CInt(a("area")) = 1)("status") = 0
+        Using mdi = NovaMDI()
+            mdi.CarregaCliente(1)
+            Dim area1 As TreeNode() = {}
+            ' The command's answer refreshes the client, so the camera tree must have its device first.
+            Esperar(Function()
+                        Dim arvores = mdi.Controls.Find("TreeView_areas", True)
+                        If arvores.Length > 0 Then area1 = CType(arvores(0), TreeView).Nodes.Find("area_1", True)
+                        Dim cftv = mdi.Controls.Find("TreeView_CFTV", True)
+                        Return area1.Length = 1 AndAlso cftv.Length = 1 AndAlso CType(cftv(0), TreeView).Nodes.Find("cftv_servidor_1", True).Length = 1
+                    End Function)
+            area1(0).ContextMenuStrip.Items("mau_area_armar_sair_1").PerformClick()
+            Esperar(Function() Log(mdi) = "Painel: Armado: Loja")
+            ' The answer's refresh of the client ends before the window closes.
+            Esperar(Function() Membro(Of Thread)(mdi, "tarefa_atualiza_cliente") IsNot Nothing AndAlso Not Membro(Of Thread)(mdi, "tarefa_atualiza_cliente").IsAlive)
+            Assert.Equal("ARM,1,AWAY,1234;1;REPOSTA", CStr(servidor.Servidor.Colecao("comandos_tcp").Last()("comando")))
         End Using
     End Sub
 
