@@ -49,11 +49,12 @@ Module AtualizacaoCondutor
             Dizer(If(TypeOf f Is Form_termo, "termo | versao " & principal?.saida.versao & " tipo " & principal?.saida.tipo,
                                              "mensagem " & f.Text & " | " & Estado(principal)))
         Next
-        ' Only the topmost dialog takes a click, once.
+        ' Only the topmost dialog takes a click: the terms once, a message box until it closes (a box
+        ' that opens over it, as the download's own "Abortado" does over the cancel's, can swallow it).
         Dim topo = dialogos.LastOrDefault()
         If TypeOf topo Is Form_termo AndAlso clicados.Add(topo) Then
             Clicar(topo, If(roteiro.Contains("recusar"), "bt_recusar", "bt_aceitar"))
-        ElseIf topo IsNot Nothing AndAlso clicados.Add(topo) Then
+        ElseIf topo IsNot Nothing AndAlso Not TypeOf topo Is Form_termo Then
             topo.BeginInvoke(New Action(AddressOf topo.Controls.OfType(Of Button)().First().PerformClick))
         End If
         If principal Is Nothing OrElse Not principal.Visible OrElse dialogos.Count > 0 Then Return
