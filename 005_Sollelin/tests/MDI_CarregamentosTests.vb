@@ -142,7 +142,7 @@ Public Class MDI_CarregamentosTests
             e.Mdi.CarregaCliente(1)
             e.Esperar(Function() e.Controle(Of Label)("lbl_cadastro_conta").Text = "1001" AndAlso e.Controle(Of DataGridView)("grid_diario_central").Rows.Count > 0)
             e.Esperar(Function() e.Mdi.Controls.Find("ControlKEYID1", True).Length = 1)
-            Dim dispositivos = CType(e.Mdi.Controls.Find("ControlKEYID1", True)(0).Controls.Find("grid_dispositivos", True)(0), DataGridView)
+            Dim dispositivos = e.Controle(Of DataGridView)("grid_dispositivos")
             e.Esperar(Function() dispositivos.Rows.Count = 2)
         Finally
             cliente("cadastro")("key_id_senha") = senha
